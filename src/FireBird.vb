@@ -1,0 +1,603 @@
+Partial Public Class aaèyëùwrrmïór
+
+    ''' <summary>
+    ''' These are the sentences to examine. The detector returns "" when this is Nothing and skips
+    ''' empty entries.
+    ''' </summary>
+    Public êâkfdõñq() As String
+
+    ''' <summary>
+    ''' Picks up to two sentences, scores their words against 24 language lists and returns a
+    ''' language name, "Uncertain", "Unable to establish language" or "". The text argument is used
+    ''' only for the American and British recount.
+    ''' </summary>
+    Private Function ïâùö7ûòxáiaçqgà8qõete(ByVal text As String) As String
+        Dim bestCount As Integer = 0
+        Dim totalWords As Integer = 0
+        Dim bestLanguage As Integer = 0
+        Dim secondBestIndex As Integer = 0
+        Dim secondBestWords As String() = Nothing
+        Dim bestPoints As Integer = 0
+        ' With no sentences loaded the result is an empty string, not one of the status messages.
+        If êâkfdõñq Is Nothing Then
+            Return ""
+        End If
+        Dim checkedWords As Integer = 0
+        ' Slots 0 to 23 follow the Select Case below. Adding a language means extending this
+        ' array, both scoring loops and the name list together.
+        Dim counts(23) As Integer
+        Dim languageName As String = ""
+        Dim averageWordLength As Integer = 0
+        Dim wordCount As Integer = 0
+        Dim secondBestPoints As Integer = 0
+        Dim bestWords(0) As String, secondBestUpper As Integer
+        Dim bestUpper As Integer
+        Dim word As String
+        Dim bestIndex As Integer = -1
+        Dim startIndex As Integer = 0
+        For sentenceIndex = startIndex To Microsoft.VisualBasic.UBound(êâkfdõñq)
+            If êâkfdõñq(sentenceIndex) = "" Then GoTo NextSentence
+            Dim sentenceWords As String() = Nothing
+            sentenceWords = çhb5öáâr4jáâuqýãékø3(êâkfdõñq(sentenceIndex))
+            ' This counts words in every non-empty sentence, not only the ones chosen later. The
+            ' "Uncertain" threshold uses this total.
+            totalWords += sentenceWords.Length
+            averageWordLength = 0
+            wordCount = 0
+            For wordIndex = 0 To Microsoft.VisualBasic.UBound(sentenceWords)
+                word = sentenceWords(wordIndex)
+                Dim wordValue As Integer
+                ' Only words whose first character code is above 64 take part in the average.
+                ' Digits, punctuation and other low codes get -1 and are left out. Val gives 0 for
+                ' text that does not begin with a number.
+                If Microsoft.VisualBasic.AscW(Microsoft.VisualBasic.Left(word, 1)) > 64 Then
+                    wordValue = CInt(Microsoft.VisualBasic.Val(word))
+                Else
+                    wordValue = -1
+                End If
+                If wordValue = 0 Then
+                    averageWordLength += Len(sentenceWords(wordIndex))
+                    wordCount += 1
+                End If
+            Next wordIndex
+            ' CInt rounds halves to even. Lengths 3 and 4 average 3.5 and round to 4, which passes
+            ' the filter below. Lengths 2, 3 and 4 give 3 and fail it.
+            If wordCount > 0 Then averageWordLength = CInt(averageWordLength / wordCount)
+            ' Length here is counted in characters, not words. A sentence qualifies only if it is
+            ' longer than the current best and its rounded average word length is 4 to 11. The
+            ' previous best becomes the second best, so the second best is whichever sentence led
+            ' before the last replacement, not necessarily the second longest.
+            If Len(êâkfdõñq(sentenceIndex)) > bestPoints And averageWordLength > 3 And averageWordLength < 12 Then
+                secondBestPoints = bestPoints
+                ' On the first qualifying sentence this copies -1, which is how the later check
+                ' knows there is no second sentence. The initial 0 never survives, because the
+                ' function returns when no sentence qualifies.
+                secondBestIndex = bestIndex
+                bestPoints = Len(êâkfdõñq(sentenceIndex))
+                bestIndex = sentenceIndex
+            End If
+NextSentence: Next sentenceIndex
+        ' Reached when no non-empty sentence has an average word length from 4 to 11.
+        If bestIndex = -1 Then
+            Return "Unable to establish language"
+        End If
+        bestWords =
+            çhb5öáâr4jáâuqýãékø3(êâkfdõñq(bestIndex))
+        bestUpper = UBound(bestWords)
+        ' At most 61 words (indices 0 to 60) are scored from each chosen sentence.
+        If bestUpper > 60 Then bestUpper = 60
+        If secondBestIndex > -1 Then
+            ' The second sentence is added only when the best one has fewer than 25 words.
+            If bestUpper < 24 Then
+                secondBestWords = çhb5öáâr4jáâuqýãékø3(êâkfdõñq(secondBestIndex))
+                secondBestUpper = UBound(secondBestWords)
+                If secondBestUpper > 60 Then secondBestUpper = 60
+            End If
+        End If
+        ' This check comes after sentence selection, so a sample with a usable sentence but fewer
+        ' than 24 words overall still reports "Uncertain".
+        If totalWords < 24 Then Return "Uncertain"
+        ' Each word is tested against every list and may score for several languages at once,
+        ' including plain, American and British English together.
+        For wordIndex = 0 To bestUpper
+            checkedWords += 1
+            If ívhëlv6ôßòyus(bestWords(wordIndex)) Then
+                counts(0) += 1
+            End If
+            If ívhëlv6ôßòyusamerican(bestWords(wordIndex)) Then
+                counts(1) += 1
+            End If
+            If ívhëlv6ôßòyusbritish(bestWords(wordIndex)) Then
+                counts(2) += 1
+            End If
+            If ÿàaeüt3sòkâêåwè(bestWords(wordIndex)) Then
+                counts(3) += 1
+            End If
+            If ýùÿêltææb7ûsay(bestWords(wordIndex)) Then
+                counts(4) += 1
+            End If
+            If q2þfó7wwdtõ(bestWords(wordIndex)) Then
+                counts(5) += 1
+            End If
+            If çfëzßûôñáçlã(bestWords(wordIndex)) Then
+                counts(6) += 1
+            End If
+            If þvxâtnþhmâö(bestWords(wordIndex)) Then
+                counts(7) += 1
+            End If
+            If oñëjêáüòùfæâu(bestWords(wordIndex)) Then
+                counts(8) += 1
+            End If
+            If ùihónâëâdùpè(bestWords(wordIndex)) Then
+                counts(9) += 1
+            End If
+            If beuâþ7êz8óx8(bestWords(wordIndex)) Then
+                counts(10) += 1
+            End If
+            If vàôpiîcfêãvöwùé(bestWords(wordIndex)) Then
+                counts(11) += 1
+            End If
+            If òiäeßãï0öuóüj(bestWords(wordIndex)) Then
+                counts(12) += 1
+            End If
+            If èèèuw09ðzáï7c4f(bestWords(wordIndex)) Then
+                counts(13) += 1
+            End If
+            If ßó1òa6zpúgïö(bestWords(wordIndex)) Then
+                counts(14) += 1
+            End If
+            If jñónîïíèè83tdèmñ(bestWords(wordIndex)) Then
+                counts(15) += 1
+            End If
+            If mõìxcë0qàåtæy(bestWords(wordIndex)) Then
+                counts(16) += 1
+            End If
+            If blùmëxönèváú9(bestWords(wordIndex)) Then
+                counts(17) += 1
+            End If
+            If wýõs3zánñöalý(bestWords(wordIndex)) Then
+                counts(18) += 1
+            End If
+            If vß2áöïêûðsqeêê(bestWords(wordIndex)) Then
+                counts(19) += 1
+            End If
+            If rßêvcþdöfïhhôøk(bestWords(wordIndex)) Then
+                counts(20) += 1
+            End If
+            If õcàdûâð0gáöê(bestWords(wordIndex)) Then
+                counts(21) += 1
+            End If
+            If yvâûägqjyàtïazns(bestWords(wordIndex)) Then
+                counts(22) += 1
+            End If
+            If áosÿgþáeîjé(bestWords(wordIndex)) Then
+                counts(23) += 1
+            End If
+        Next wordIndex
+        ' secondBestUpper stays 0 when no second sentence was loaded, so this test also keeps
+        ' secondBestWords from being read while it is Nothing. A one-word second sentence is
+        ' skipped too.
+        If secondBestUpper > 0 Then
+            For wordIndex = 0 To secondBestUpper
+                checkedWords += 1
+                If ívhëlv6ôßòyus(secondBestWords(wordIndex)) Then
+                    counts(0) += 1
+                End If
+                If ívhëlv6ôßòyusamerican(secondBestWords(wordIndex)) Then
+                    counts(1) += 1
+                End If
+                If ívhëlv6ôßòyusbritish(secondBestWords(wordIndex)) Then
+                    counts(2) += 1
+                End If
+                If ÿàaeüt3sòkâêåwè(secondBestWords(wordIndex)) Then
+                    counts(3) += 1
+                End If
+                If ýùÿêltææb7ûsay(secondBestWords(wordIndex)) Then
+                    counts(4) += 1
+                End If
+                If q2þfó7wwdtõ(secondBestWords(wordIndex)) Then
+                    counts(5) += 1
+                End If
+                If çfëzßûôñáçlã(secondBestWords(wordIndex)) Then
+                    counts(6) += 1
+                End If
+                If þvxâtnþhmâö(secondBestWords(wordIndex)) Then
+                    counts(7) += 1
+                End If
+                If oñëjêáüòùfæâu(secondBestWords(wordIndex)) Then
+                    counts(8) += 1
+                End If
+                If ùihónâëâdùpè(secondBestWords(wordIndex)) Then
+                    counts(9) += 1
+                End If
+                If beuâþ7êz8óx8(secondBestWords(wordIndex)) Then
+                    counts(10) += 1
+                End If
+                If vàôpiîcfêãvöwùé(secondBestWords(wordIndex)) Then
+                    counts(11) += 1
+                End If
+                If òiäeßãï0öuóüj(secondBestWords(wordIndex)) Then
+                    counts(12) += 1
+                End If
+                If èèèuw09ðzáï7c4f(secondBestWords(wordIndex)) Then
+                    counts(13) += 1
+                End If
+                If ßó1òa6zpúgïö(secondBestWords(wordIndex)) Then
+                    counts(14) += 1
+                End If
+                If jñónîïíèè83tdèmñ(secondBestWords(wordIndex)) Then
+                    counts(15) += 1
+                End If
+                If mõìxcë0qàåtæy(secondBestWords(wordIndex)) Then
+                    counts(16) += 1
+                End If
+                If blùmëxönèváú9(secondBestWords(wordIndex)) Then
+                    counts(17) += 1
+                End If
+                If wýõs3zánñöalý(secondBestWords(wordIndex)) Then
+                    counts(18) += 1
+                End If
+                If vß2áöïêûðsqeêê(secondBestWords(wordIndex)) Then
+                    counts(19) += 1
+                End If
+                If rßêvcþdöfïhhôøk(secondBestWords(wordIndex)) Then
+                    counts(20) += 1
+                End If
+                If õcàdûâð0gáöê(secondBestWords(wordIndex)) Then
+                    counts(21) += 1
+                End If
+                If yvâûägqjyàtïazns(secondBestWords(wordIndex)) Then
+                    counts(22) += 1
+                End If
+                If áosÿgþáeîjé(secondBestWords(wordIndex)) Then
+                    counts(23) += 1
+                End If
+            Next wordIndex
+        End If
+        ' The strict comparison keeps the lowest index on a tie, so plain English wins ties, and
+        ' an all-zero count also yields "English".
+        For languageIndex = 0 To 23
+            If counts(languageIndex) > bestCount Then
+                bestCount = counts(languageIndex)
+                bestLanguage = languageIndex
+            End If
+        Next languageIndex
+        ' checkedWords is 0 only when the best sentence split into no words. The result is then an
+        ' empty string.
+        If checkedWords > 0 Then
+            Select Case bestLanguage
+                Case 0 : languageName = "English"
+                Case 1 : languageName = "English (American)"
+                Case 2 : languageName = "English (British)"
+                Case 3 : languageName = "Afrikaans"
+                Case 4 : languageName = "Croatian"
+                Case 5 : languageName = "Czech"
+                Case 6 : languageName = "Danish"
+                Case 7 : languageName = "Dutch"
+                Case 8 : languageName = "Finnish"
+                Case 9 : languageName = "French"
+                Case 10 : languageName = "German"
+                Case 11 : languageName = "Hungarian"
+                Case 12 : languageName = "Italian"
+                Case 13 : languageName = "Norwegian"
+                Case 14 : languageName = "Polish"
+                Case 15 : languageName = "Portuguese"
+                Case 16 : languageName = "Spanish"
+                Case 17 : languageName = "Swedish"
+                Case 18 : languageName = "Turkish"
+                Case 19 : languageName = "Romanian"
+                Case 20 : languageName = "Slovakian"
+                Case 21 : languageName = "Gaelic"
+                Case 22 : languageName = "Indonesian"
+                Case 23 : languageName = "Malay"
+            End Select
+        Else
+            languageName = ""
+        End If
+        ' Only a plain English result is refined. The recount runs over the whole text rather than
+        ' the chosen sentences.
+        If languageName = "English" Then
+            bestWords = Nothing
+            counts = Nothing
+            ' ReDim gives a fresh zeroed array, so the earlier scores do not carry into the
+            ' American and British recount.
+            ReDim counts(23)
+            bestWords = çhb5öáâr4jáâuqýãékø3(text)
+            If bestWords.Length > 0 Then
+                For wordIndex = 0 To UBound(bestWords)
+                    If ívhëlv6ôßòyusamerican(bestWords(wordIndex)) Then
+                        counts(1) += 1
+                    End If
+                    If ívhëlv6ôßòyusbritish(bestWords(wordIndex)) Then
+                        counts(2) += 1
+                    End If
+                Next
+                ' Equal counts, including none at all, leave the answer as plain "English".
+                If counts(1) <> counts(2) Then
+                    bestCount = 0
+                    bestLanguage = 0
+                    For languageIndex = 1 To 2
+                        If counts(languageIndex) > bestCount Then
+                            bestCount = counts(languageIndex)
+                            bestLanguage = languageIndex
+                        End If
+                    Next languageIndex
+                    Select Case bestLanguage
+                        Case 0 : languageName = "English"
+                        Case 1 : languageName = "English (American)"
+                        Case 2 : languageName = "English (British)"
+                    End Select
+                End If
+            End If
+        End If
+        Return languageName
+    End Function
+
+    Private Function ívhëlv6ôßòyus(ByVal word As String) As Boolean
+        ' Maps "a" to "z" onto rows 0 to 25 of the word table. Any other initial, including
+        ' accented letters and digits, is no match. Lowercasing first lets a capitalised word
+        ' match.
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then Return False
+        word = word.ToLower
+        ' Only the row for the word's initial is searched. The bound array holds that row's last
+        ' used index, so the loop includes it.
+        For wordIndex = 0 To gcùéôÿ6çùôökáyãóvjïod9(letterIndex)
+            If word = BasicEnglishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ívhëlv6ôßòyusamerican(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ùüàbßeçzbghààêâbauürtþóawãïßîs(letterIndex)
+            If word = BasicEnglishWordsAmerican(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ívhëlv6ôßòyusbritish(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1).ToLower) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To øìòxeòùgæ6drëtrñäú3rüåõrcváéb(letterIndex)
+            If word = BasicEnglishWordsBritish(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ÿàaeüt3sòkâêåwè(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        ' Initials above "z" are shifted down by a further 126, so an accented initial maps to its
+        ' code minus 223. "é" (233) lands in row 10, the same row as "k", so each row mixes words
+        ' from both ranges. Codes 123 to 222 go negative and are rejected below.
+        If letterIndex > 25 Then letterIndex -= 126
+        ' A limit of 36 admits initials up to code 259. Rows 26 to 36 are reached only by initials
+        ' from code 249 upward.
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ã3úozøpôôïáoêyðnfoðekäac(letterIndex)
+            If word = BasicAfrikaansWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ýùÿêltææb7ûsay(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To aôþüâãõyéîøêæo4ïør1üéãv(letterIndex)
+            If word = BasicCroatianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function q2þfó7wwdtõ(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To øüòàpjädðbßmêï8îdêkn(letterIndex)
+            If word = BasicCzechWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function çfëzßûôñáçlã(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        ' A limit of 57 admits initials up to code 280.
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ð8ýbádþeóôõãmíðííssx4(letterIndex)
+            If word = BasicDanishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function þvxâtnþhmâö(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        ' A limit of 30 admits initials up to code 253.
+        If letterIndex > 30 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To áãôiàsøëññjôûèèøú6yå(letterIndex)
+            If word = BasicDutchWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function oñëjêáüòùfæâu(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To pêè2óêózþggønâåùöäøíßè(letterIndex)
+            If word = BasicFinnishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ùihónâëâdùpè(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To øpzrmi1dïivmb1ýçmúouð(letterIndex)
+            If word = BasicFrenchWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function beuâþ7êz8óx8(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To íhncjpcúecï1wîm9çê7ï8(letterIndex)
+            If word = BasicGermanWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function vàôpiîcfêãvöwùé(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ô5gemümóúa7æqnqìßáæìz6uw(letterIndex)
+            If word = BasicHungarianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function òiäeßãï0öuóüj(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        ' A limit of 27 admits initials up to code 250.
+        If letterIndex > 27 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To dfýñ5ýõpüú6ìænëöñüóöau(letterIndex)
+            If word = BasicItalianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function èèèuw09ðzáï7c4f(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ôvkðenkàcüáok46ìamiäñá6ì(letterIndex)
+            If word = BasicNorwegianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function ßó1òa6zpúgïö(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To s21ûøicçrpëúézîýþýùwå(letterIndex)
+            If word = BasicPolishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function jñónîïíèè83tdèmñ(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 27 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To aÿtßòþéþwgáæ4hòdâññúíaæwm(letterIndex)
+            If word = BasicPortugueseWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function mõìxcë0qàåtæy(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 27 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To moôdî0exwãì5yêç0ýólñá9(letterIndex)
+            If word = BasicSpanishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function blùmëxönèváú9(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To ùóúàüîølëüvëüþpgùkoæäñ(letterIndex)
+            If word = BasicSwedishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function wýõs3zánñöalý(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 36 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To gpôük2öêùþiëízæìlábìpa(letterIndex)
+            If word = BasicTurkishWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function vß2áöïêûðsqeêê(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To jõhöþäjonzquúlvñúõókwrg(letterIndex)
+            If word = BasicRomanianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+End Class

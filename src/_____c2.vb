@@ -1,0 +1,321 @@
+Partial Public Class ÿöþëåc2
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Current entries that are added to the address, e-mail and entity-name histories.
+    ''' </summary>
+    Private jöélcòøà2â As String
+    Private ôpáàepãìnbklõjöæåès7íâk As String
+    Private pzæðñáû6lûÿñfæz2å As String
+
+    Private ñøûùîôd5pèëðódîè As Boolean
+    ''' <summary>
+    ''' Histories behind TextBox3 (web address), TextBox2 (entity name) and TextBox5 (e-mail).
+    ''' </summary>
+    Private oæqýálâ9ãlrr5rêãñâúãaé As System.Windows.Forms.AutoCompleteStringCollection
+    Private þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo As System.Windows.Forms.AutoCompleteStringCollection
+    Private wtvëyúzóôzpëåþüøïîzþähùe As System.Windows.Forms.AutoCompleteStringCollection
+
+
+    Public ubrð1hûýðùâÿfáwèèîüß As Boolean
+    Public fñùvçóiwhæwjüåäx As Boolean
+    Public éùñáqjîiðàðæhó67rúñnt As String
+    Public aoòo3jmîmðzprèiücompletelist As String
+    Public àabèqà3íàêñvæp514x9wñst As String
+
+    Public ò0zäúêíêõûïöçöôm As Boolean
+    Public rm0åahønywkãæñeønî As Boolean
+    Public ãîüúwhgäuìñë2üý9e As String
+    Public l4ìôyõlrçúûûtdì2u As Integer
+
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+
+    ''' <summary>
+    ''' Loads the settings, proxy and activation values from the machine registry, then fills the
+    ''' three autocomplete histories from their stored lists.
+    ''' </summary>
+    Private Sub jûrìúpd0däçvñ7ìéqqyví()
+
+
+        Dim autoCompleteSetting As String
+        autoCompleteSetting = ""
+
+        ' GetValue returns Nothing when the Settings key does not exist, and VB treats Nothing as
+        ' equal to "". On a machine with no key the method exits and every field keeps its current
+        ' value.
+        autoCompleteSetting = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1"c)
+        If autoCompleteSetting = "" Then Exit Sub
+
+        ' The stored text converts to Boolean from both "1"/"0" (the defaults) and the
+        ' "True"/"False" text that the save routine writes.
+        ubrð1hûýðùâÿfáwèèîüß = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1"c)
+        fñùvçóiwhæwjüåäx = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", "1"c)
+        éùñáqjîiðàðæhó67rúñnt = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", "")
+        aoòo3jmîmðzprèiücompletelist = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", "")
+        àabèqà3íàêñvæp514x9wñst = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", "")
+
+        ò0zäúêíêõûïöçöôm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", "0"c)
+        rm0åahønywkãæñeønî = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", "1"c)
+        ãîüúwhgäuìñë2üý9e = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", "")
+        ' The port is stored as text and converted to Integer here, so text that is not numeric
+        ' throws on conversion.
+        l4ìôyõlrçúûûtdì2u = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", "80")
+
+
+        úx7uë = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", "INF")
+        iõwvbýêðw7kb = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", "0"c)
+
+        äör6fcô0jæm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", "0"c)
+        øwibtìvà0eòïïõ = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", "")
+        özuáðtêfhîë0mpu = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", "")
+
+        Dim word_list() As String
+        ' The save routine ends every word with vbCr, so the split always yields a trailing empty
+        ' element. For example, "a" vbCr "b" vbCr gives "a", "b", "". An empty stored list gives
+        ' one "" element.
+        word_list = éùñáqjîiðàðæhó67rúñnt.Split(vbCr) ' carriage-return-delimited word list
+
+
+
+        ' Add that list to the AutoCompleteCustomSource.
+        Dim idx As Integer
+        ' Split always returns at least one element, so this loop runs at least once.
+        For idx = 0 To UBound(word_list)
+            oæqýálâ9ãlrr5rêãñâúãaé.Add(word_list(idx))
+
+        Next
+
+        TextBox3.AutoCompleteCustomSource = oæqýálâ9ãlrr5rêãñâúãaé
+
+        ' Erase the word list to save memory.
+        word_list = Nothing
+
+
+        ' load other list
+        word_list = aoòo3jmîmðzprèiücompletelist.Split(vbCr)          ' Split the delimited string.
+
+        ' Add that list to the AutoCompleteCustomSource.
+        For idx = 0 To UBound(word_list)
+            þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Add(word_list(idx))
+
+        Next
+
+        TextBox2.AutoCompleteCustomSource = þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo
+
+        ' Erase the word list to save memory.
+        word_list = Nothing
+
+
+        word_list = àabèqà3íàêñvæp514x9wñst.Split(vbCr)          ' Split the delimited string.
+
+        ' Add that list to the AutoCompleteCustomSource.
+        For idx = 0 To UBound(word_list)
+            wtvëyúzóôzpëåþüøïîzþähùe.Add(word_list(idx))
+
+        Next
+
+        TextBox5.AutoCompleteCustomSource = wtvëyúzóôzpëåþüøïîzþähùe
+
+
+    End Sub
+    Public Sub ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
+
+        ' CStr on a Boolean writes "True" or "False". The loader reads that back, so the "1"/"0"
+        ' defaults matter only until the first save.
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", CStr(ubrð1hûýðùâÿfáwèèîüß))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", CStr(fñùvçóiwhæwjüåäx))
+
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", CStr(ò0zäúêíêõûïöçöôm))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", CStr(rm0åahønywkãæñeønî))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", (ãîüúwhgäuìñë2üý9e))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", CStr(l4ìôyõlrçúûûtdì2u))
+
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", (úx7uë), Microsoft.Win32.RegistryValueKind.String)
+        ' FBA is forced to a DWord, so its field must convert to an integer.
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", (iõwvbýêðw7kb), Microsoft.Win32.RegistryValueKind.DWord)
+
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", CStr(äör6fcô0jæm))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", (øwibtìvà0eòïïõ), Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", (özuáðtêfhîë0mpu), Microsoft.Win32.RegistryValueKind.String)
+
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds each history as a vbCr-terminated string and writes all three back to the registry.
+    ''' </summary>
+    Private Sub ìlïtníïemrpôdcõ508fyìåtem()
+
+        éùñáqjîiðàðæhó67rúñnt = ""
+        Dim lne As String
+        lne = ""
+
+        For Each word As String In oæqýálâ9ãlrr5rêãñâúãaé
+            ' A word is skipped only when it equals the word just before it. Adjacent repeats,
+            ' such as the same word added twice in a row, are written once, while repeats further
+            ' apart are kept. Because lne starts as "", an empty first word is also dropped.
+            If word <> lne Then éùñáqjîiðàðæhó67rúñnt = éùñáqjîiðàðæhó67rúñnt + word + vbCr
+            lne = word
+
+
+        Next
+
+        aoòo3jmîmðzprèiücompletelist = ""
+        lne = ""
+
+        For Each word As String In þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo
+            If word <> lne Then aoòo3jmîmðzprèiücompletelist = aoòo3jmîmðzprèiücompletelist + word + vbCr
+            lne = word
+
+
+        Next
+
+        àabèqà3íàêñvæp514x9wñst = ""
+        lne = ""
+
+        For Each word As String In wtvëyúzóôzpëåþüøïîzþähùe
+            If word <> lne Then àabèqà3íàêñvæp514x9wñst = àabèqà3íàêñvæp514x9wñst + word + vbCr
+            lne = word
+        Next
+
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", (éùñáqjîiðàðæhó67rúñnt))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", (aoòo3jmîmðzprèiücompletelist))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", (àabèqà3íàêñvæp514x9wñst))
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds the current entries to their histories, then saves at once, so each addition persists
+    ''' even if the application closes later without saving.
+    ''' </summary>
+    Private Sub ôî7weßcúõhßÿõkôéc()
+
+        If ubrð1hûýðùâÿfáwèèîüß = True Then
+
+            If oæqýálâ9ãlrr5rêãñâúãaé.Contains(jöélcòøà2â) = False Then
+                oæqýálâ9ãlrr5rêãñâúãaé.Add(jöélcòøà2â)
+                TextBox3.AutoCompleteCustomSource.Add(jöélcòøà2â)
+            End If
+
+            ' Empty entity names are never added to the history.
+            If pzæðñáû6lûÿñfæz2å <> "" And þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Contains(pzæðñáû6lûÿñfæz2å) = False Then
+                þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Add(pzæðñáû6lûÿñfæz2å)
+                TextBox2.AutoCompleteCustomSource.Add(pzæðñáû6lûÿñfæz2å)
+            End If
+
+            If ôpáàepãìnbklõjöæåès7íâk <> "" And wtvëyúzóôzpëåþüøïîzþähùe.Contains(ôpáàepãìnbklõjöæåès7íâk) = False Then
+                wtvëyúzóôzpëåþüøïîzþähùe.Add(ôpáàepãìnbklõjöæåès7íâk)
+                TextBox5.AutoCompleteCustomSource.Add(ôpáàepãìnbklõjöæåès7íâk)
+            End If
+
+            ìlïtníïemrpôdcõ508fyìåtem()
+
+        End If
+
+    End Sub
+
+    Private Sub üóòûð4êö5êøeæzçàc7pn()
+
+        If ubrð1hûýðùâÿfáwèèîüß = True Then
+            TextBox3.AutoCompleteMode = AutoCompleteMode.Suggest
+            TextBox2.AutoCompleteMode = AutoCompleteMode.Append
+            TextBox5.AutoCompleteMode = AutoCompleteMode.Append
+            ' When set, the address box uses the system history list and ignores its custom list.
+            If fñùvçóiwhæwjüåäx = True Then
+                TextBox3.AutoCompleteSource = AutoCompleteSource.HistoryList
+            Else
+                TextBox3.AutoCompleteSource = AutoCompleteSource.CustomSource
+            End If
+        Else
+
+            TextBox3.AutoCompleteMode = AutoCompleteMode.None
+            TextBox2.AutoCompleteMode = AutoCompleteMode.None
+            TextBox5.AutoCompleteMode = AutoCompleteMode.None
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Empties the histories and then saves, which leaves "" in all three registry values.
+    ''' </summary>
+    Public Sub øáyèêä4ìçtäwökñö4mshf()
+        oæqýálâ9ãlrr5rêãñâúãaé.Clear()
+        þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Clear()
+        wtvëyúzóôzpëåþüøïîzþähùe.Clear()
+
+        TextBox3.AutoCompleteCustomSource.Clear()
+        TextBox2.AutoCompleteCustomSource.Clear()
+        TextBox5.AutoCompleteCustomSource.Clear()
+
+        ìlïtníïemrpôdcõ508fyìåtem()
+    End Sub
+
+    Private Sub ekrú1ôfçkjp(ByVal sender As Object, ByVal e As System.EventArgs)
+        ñøûùîôd5pèëðódîè = False
+        KeyPreview = True
+        ' Turning Timer1 off means this runs once per enable.
+        Timer1.Enabled = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Show only makes the window visible again and does not change WindowState.
+    ''' </summary>
+    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+
+        Me.Show()
+
+    End Sub
+
+    Private Sub üühüoøzönqhoøukeátùûõfm1â(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        aîdsëøbêçüg.ShowDialog()
+
+        ' Once activation is recorded, the registration menu item is disabled.
+        If äör6fcô0jæm = True Then ToolStripMenuItem26.Enabled = False
+
+    End Sub
+
+    Private Sub kàdöànâåùäâymmiêvr4æyrqøj(ByVal sender As Object, ByVal e As System.EventArgs)
+        Process.Start(ëyîêølýwôüáhdvõõñl)
+    End Sub
+
+    Private Sub t0lö50íj1xâxímóu1ñ1áûüpqp(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The relative file name resolves against the current working directory.
+        Process.Start("Firebird Help.chm")
+    End Sub
+
+    ''' <summary>
+    ''' Timer2 is turned off before the modal dialog, because a Windows Forms timer keeps ticking
+    ''' while ShowDialog runs its message loop and would fire again.
+    ''' </summary>
+    Private Sub úòðxðrz71ýì(ByVal sender As Object, ByVal e As System.EventArgs)
+        Timer2.Enabled = False
+        ãcpêâyõæ5m.ShowDialog()
+        If qüxhïòáâð = True Then
+            úx7uë = "INF"
+            îûïë6m = "INF"
+            ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
+            ëïxí8ób("INF")
+            ùcìñétj()
+        End If
+
+        àaàyëðýñoøñgíãmìå.ShowDialog()
+
+    End Sub
+
+    Private Sub RadioButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
+        ' Either radio button moves focus to the address box so typing can start at once.
+        TextBox3.Focus()
+
+    End Sub
+
+    Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
+        TextBox3.Focus()
+
+    End Sub
+End Class
