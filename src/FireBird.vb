@@ -343,7 +343,7 @@ NextSentence: Next sentenceIndex
         word = word.ToLower
         ' Only the row for the word's initial is searched. The bound array holds that row's last
         ' used index, so the loop includes it.
-        For wordIndex = 0 To gcùéôÿ6çùôökáyãóvjïod9(letterIndex)
+        For wordIndex = 0 To EnglishLetterCount(letterIndex)
             If word = BasicEnglishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -354,7 +354,7 @@ NextSentence: Next sentenceIndex
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ùüàbßeçzbghààêâbauürtþóawãïßîs(letterIndex)
+        For wordIndex = 0 To AmericanLetterCount(letterIndex)
             If word = BasicEnglishWordsAmerican(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -365,7 +365,7 @@ NextSentence: Next sentenceIndex
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To øìòxeòùgæ6drëtrñäú3rüåõrcváéb(letterIndex)
+        For wordIndex = 0 To BritishLetterCount(letterIndex)
             If word = BasicEnglishWordsBritish(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -383,7 +383,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ã3úozøpôôïáoêyðnfoðekäac(letterIndex)
+        For wordIndex = 0 To AfrikaansLetterCount(letterIndex)
             If word = BasicAfrikaansWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -396,7 +396,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To aôþüâãõyéîøêæo4ïør1üéãv(letterIndex)
+        For wordIndex = 0 To CroatianLetterCount(letterIndex)
             If word = BasicCroatianWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -409,7 +409,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To øüòàpjädðbßmêï8îdêkn(letterIndex)
+        For wordIndex = 0 To CzechLetterCount(letterIndex)
             If word = BasicCzechWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -423,7 +423,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ð8ýbádþeóôõãmíðííssx4(letterIndex)
+        For wordIndex = 0 To DanishLetterCount(letterIndex)
             If word = BasicDanishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -437,7 +437,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 30 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To áãôiàsøëññjôûèèøú6yå(letterIndex)
+        For wordIndex = 0 To DutchLetterCount(letterIndex)
             If word = BasicDutchWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -450,7 +450,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To pêè2óêózþggønâåùöäøíßè(letterIndex)
+        For wordIndex = 0 To FinnishLetterCount(letterIndex)
             If word = BasicFinnishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -463,7 +463,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To øpzrmi1dïivmb1ýçmúouð(letterIndex)
+        For wordIndex = 0 To FrenchLetterCount(letterIndex)
             If word = BasicFrenchWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -476,7 +476,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To íhncjpcúecï1wîm9çê7ï8(letterIndex)
+        For wordIndex = 0 To GermanLetterCount(letterIndex)
             If word = BasicGermanWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -489,7 +489,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ô5gemümóúa7æqnqìßáæìz6uw(letterIndex)
+        For wordIndex = 0 To HungarianLetterCount(letterIndex)
             If word = BasicHungarianWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -503,7 +503,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 27 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To dfýñ5ýõpüú6ìænëöñüóöau(letterIndex)
+        For wordIndex = 0 To ItalianLetterCount(letterIndex)
             If word = BasicItalianWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -516,7 +516,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ôvkðenkàcüáok46ìamiäñá6ì(letterIndex)
+        For wordIndex = 0 To NorwegianLetterCount(letterIndex)
             If word = BasicNorwegianWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -529,7 +529,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To s21ûøicçrpëúézîýþýùwå(letterIndex)
+        For wordIndex = 0 To PolishLetterCount(letterIndex)
             If word = BasicPolishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -542,7 +542,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 27 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To aÿtßòþéþwgáæ4hòdâññúíaæwm(letterIndex)
+        For wordIndex = 0 To PortugueseLetterCount(letterIndex)
             If word = BasicPortugueseWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -555,7 +555,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 27 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To moôdî0exwãì5yêç0ýólñá9(letterIndex)
+        For wordIndex = 0 To SpanishLetterCount(letterIndex)
             If word = BasicSpanishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -568,7 +568,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To ùóúàüîølëüvëüþpgùkoæäñ(letterIndex)
+        For wordIndex = 0 To SwedishLetterCount(letterIndex)
             If word = BasicSwedishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -581,7 +581,7 @@ NextSentence: Next sentenceIndex
         If letterIndex > 36 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To gpôük2öêùþiëízæìlábìpa(letterIndex)
+        For wordIndex = 0 To TurkishLetterCount(letterIndex)
             If word = BasicTurkishWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
@@ -594,8 +594,60 @@ NextSentence: Next sentenceIndex
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To jõhöþäjonzquúlvñúõókwrg(letterIndex)
+        For wordIndex = 0 To RomanianLetterCount(letterIndex)
             If word = BasicRomanianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function rßêvcþdöfïhhôøk(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To SlovakianLetterCount(letterIndex)
+            If word = BasicSlovakianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function õcàdûâð0gáöê(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To GaelicLetterCount(letterIndex)
+            If word = BasicGaelicWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function yvâûägqjyàtïazns(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To IndonesianLetterCount(letterIndex)
+            If word = BasicIndonesianWords(letterIndex, wordIndex) Then Return True
+        Next wordIndex
+        Return False
+    End Function
+
+    Private Function áosÿgþáeîjé(ByVal word As String) As Boolean
+        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
+        If letterIndex < 0 Then Return False
+        If letterIndex > 25 Then letterIndex -= 126
+        If letterIndex > 57 Then Return False
+        If letterIndex < 0 Then Return False
+        word = word.ToLower
+        For wordIndex = 0 To MalayLetterCount(letterIndex)
+            If word = BasicMalayWords(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
     End Function

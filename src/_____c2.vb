@@ -51,28 +51,29 @@ Partial Public Class ÿöþëåc2
         autoCompleteSetting = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1"c)
         If autoCompleteSetting = "" Then Exit Sub
 
-        ' The stored text converts to Boolean from both "1"/"0" (the defaults) and the
-        ' "True"/"False" text that the save routine writes.
-        ubrð1hûýðùâÿfáwèèîüß = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1"c)
-        fñùvçóiwhæwjüåäx = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", "1"c)
+        ' The stored text converts to Boolean from both "1"/"0" (the defaults, given as strings,
+        ' since a Char does not convert to Boolean) and the "True"/"False" text that the save
+        ' routine writes.
+        ubrð1hûýðùâÿfáwèèîüß = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1")
+        fñùvçóiwhæwjüåäx = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", "1")
         éùñáqjîiðàðæhó67rúñnt = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", "")
         aoòo3jmîmðzprèiücompletelist = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", "")
         àabèqà3íàêñvæp514x9wñst = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", "")
 
-        ò0zäúêíêõûïöçöôm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", "0"c)
-        rm0åahønywkãæñeønî = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", "1"c)
+        ò0zäúêíêõûïöçöôm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", "0")
+        rm0åahønywkãæñeønî = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", "1")
         ãîüúwhgäuìñë2üý9e = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", "")
         ' The port is stored as text and converted to Integer here, so text that is not numeric
         ' throws on conversion.
         l4ìôyõlrçúûûtdì2u = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", "80")
 
 
-        úx7uë = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", "INF")
-        iõwvbýêðw7kb = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", "0"c)
+        RegistryCode = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", "INF")
+        UsageCount = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", "0")
 
-        äör6fcô0jæm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", "0"c)
-        øwibtìvà0eòïïõ = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", "")
-        özuáðtêfhîë0mpu = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", "")
+        IsActivated = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", "0")
+        StoredMachineCode = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", "")
+        EnteredActivationKey = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", "")
 
         Dim word_list() As String
         ' The save routine ends every word with vbCr, so the split always yields a trailing empty
@@ -135,13 +136,13 @@ Partial Public Class ÿöþëåc2
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", (ãîüúwhgäuìñë2üý9e))
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", CStr(l4ìôyõlrçúûûtdì2u))
 
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", (úx7uë), Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", (RegistryCode), Microsoft.Win32.RegistryValueKind.String)
         ' FBA is forced to a DWord, so its field must convert to an integer.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", (iõwvbýêðw7kb), Microsoft.Win32.RegistryValueKind.DWord)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBA", (UsageCount), Microsoft.Win32.RegistryValueKind.DWord)
 
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", CStr(äör6fcô0jæm))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", (øwibtìvà0eòïïõ), Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", (özuáðtêfhîë0mpu), Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activated", CStr(IsActivated))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Serial Number", (StoredMachineCode), Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "Activation Key", (EnteredActivationKey), Microsoft.Win32.RegistryValueKind.String)
 
     End Sub
 
@@ -254,7 +255,7 @@ Partial Public Class ÿöþëåc2
         ìlïtníïemrpôdcõ508fyìåtem()
     End Sub
 
-    Private Sub ekrú1ôfçkjp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ekrú1ôfçkjp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ñøûùîôd5pèëðódîè = False
         KeyPreview = True
         ' Turning Timer1 off means this runs once per enable.
@@ -271,20 +272,20 @@ Partial Public Class ÿöþëåc2
 
     End Sub
 
-    Private Sub üühüoøzönqhoøukeátùûõfm1â(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub üühüoøzönqhoøukeátùûõfm1â(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem26.Click
 
         aîdsëøbêçüg.ShowDialog()
 
         ' Once activation is recorded, the registration menu item is disabled.
-        If äör6fcô0jæm = True Then ToolStripMenuItem26.Enabled = False
+        If IsActivated = True Then ToolStripMenuItem26.Enabled = False
 
     End Sub
 
-    Private Sub kàdöànâåùäâymmiêvr4æyrqøj(ByVal sender As Object, ByVal e As System.EventArgs)
-        Process.Start(ëyîêølýwôüáhdvõõñl)
+    Private Sub kàdöànâåùäâymmiêvr4æyrqøj(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
+        Process.Start(ProductUrl)
     End Sub
 
-    Private Sub t0lö50íj1xâxímóu1ñ1áûüpqp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub t0lö50íj1xâxímóu1ñ1áûüpqp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem25.Click
         ' The relative file name resolves against the current working directory.
         Process.Start("Firebird Help.chm")
     End Sub
@@ -293,15 +294,15 @@ Partial Public Class ÿöþëåc2
     ''' Timer2 is turned off before the modal dialog, because a Windows Forms timer keeps ticking
     ''' while ShowDialog runs its message loop and would fire again.
     ''' </summary>
-    Private Sub úòðxðrz71ýì(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub úòðxðrz71ýì(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Timer2.Enabled = False
         ãcpêâyõæ5m.ShowDialog()
-        If qüxhïòáâð = True Then
-            úx7uë = "INF"
-            îûïë6m = "INF"
+        If PendingFlag = True Then
+            RegistryCode = "INF"
+            FileCode = "INF"
             ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
-            ëïxí8ób("INF")
-            ùcìñétj()
+            WriteInfFile("INF")
+            VerifyLicence()
         End If
 
         àaàyëðýñoøñgíãmìå.ShowDialog()
@@ -317,5 +318,123 @@ Partial Public Class ÿöþëåc2
     Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         TextBox3.Focus()
 
+    End Sub
+
+    Private WithEvents assessment As aaèyëùwrrmïór
+
+    ''' <summary>
+    ''' Start-up: histories, settings, the two lists, the word lists, the IP ranges and the licence.
+    ''' </summary>
+    Private Sub ÿöþëåc2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Text = Application.ProductName
+        oæqýálâ9ãlrr5rêãñâúãaé = New System.Windows.Forms.AutoCompleteStringCollection
+        þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo = New System.Windows.Forms.AutoCompleteStringCollection
+        wtvëyúzóôzpëåþüøïîzþähùe = New System.Windows.Forms.AutoCompleteStringCollection
+        jûrìúpd0däçvñ7ìéqqyví()
+        üóòûð4êö5êøeæzçàc7pn()
+        ComboBox1.Items.AddRange(EnterpriseSizes)
+        ComboBox1.SelectedIndex = 0
+        ComboBox2.Items.AddRange(EstablishmentPeriods)
+        ComboBox2.SelectedIndex = 0
+        global_var_WordChecker_init = True
+        LoadLanguages()
+        LoadIpRanges = True
+        InitialiseLicence()
+        Timer1.Enabled = True
+        If IsActivated Then ToolStripMenuItem26.Enabled = False Else Timer2.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Begin Assessment: runs the assessment, counts the use and shows the result. While
+    ''' activation is required it opens Activate Product instead.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If ActivationRequired And Not IsActivated Then
+            üühüoøzönqhoøukeátùûõfm1â(sender, e)
+            Exit Sub
+        End If
+        If TextBox3.Text.Trim = "" Then
+            MsgBox("Please enter the website address.", MsgBoxStyle.Exclamation)
+            TextBox3.Focus()
+            Exit Sub
+        End If
+        jöélcòøà2â = TextBox3.Text.Trim
+        pzæðñáû6lûÿñfæz2å = TextBox2.Text.Trim
+        ôpáàepãìnbklõjöæåès7íâk = TextBox5.Text.Trim
+        ôî7weßcúõhßÿõkôéc()
+        ClearResults()
+        ProgressBar1.Value = 0
+        ProgressBar1.Visible = True
+        Button4.Visible = True
+        Button1.Enabled = False
+        TextBox7.Text = "Assessing..."
+        assessment = New aaèyëùwrrmïór
+        Dim level As Integer = assessment.Assess(pzæðñáû6lûÿñfæz2å, jöélcòøà2â, ôpáàepãìnbklõjöæåès7íâk, RadioButton1.Checked, ComboBox1.SelectedIndex, ComboBox2.SelectedIndex, ãîüúwhgäuìñë2üý9e, l4ìôyõlrçúûûtdì2u, ò0zäúêíêõûïöçöôm, rm0åahønywkãæñeønî)
+        ProgressBar1.Visible = False
+        Button4.Visible = False
+        Button1.Enabled = True
+        If level < 0 Then
+            TextBox7.Text = "Assessment cancelled"
+            Exit Sub
+        End If
+        UsageCount += 1
+        VerifyLicence()
+        TextBox8.Text = pzæðñáû6lûÿñfæz2å
+        TextBox6.Text = assessment.Title
+        TextBox4.Text = CStr(level)
+        LinkLabel1.Text = "http://" & assessment.âaõwùéeþme
+        Dim flagKey As String = assessment.ìzçmféûb.ToUpper & ".gif"
+        If ImageList1.Images.ContainsKey(flagKey) Then PictureBox11.Image = ImageList1.Images(flagKey)
+        Label15.Text = If(assessment.ìzçmféûb = "", "-", assessment.ìzçmféûb.ToUpper)
+        ToolTip1.SetToolTip(PictureBox11, assessment.CountryName)
+        TextBox7.Text = assessment.Findings
+    End Sub
+
+    Private Sub assessment_PartDone(ByVal part As String) Handles assessment.PartDone
+        ProgressBar1.PerformStep()
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+        If assessment IsNot Nothing Then assessment.ßódnsâòqb = True
+    End Sub
+
+    Private Sub ClearResults()
+        TextBox8.Text = ""
+        TextBox6.Text = ""
+        TextBox4.Text = ""
+        TextBox7.Text = ""
+        LinkLabel1.Text = "?"
+        Label15.Text = "-"
+        PictureBox11.Image = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' New Assessment and File > New clear the entries and the results.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click, ToolStripMenuItem19.Click
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        TextBox5.Text = ""
+        ComboBox1.SelectedIndex = 0
+        ComboBox2.SelectedIndex = 0
+        ClearResults()
+        TextBox3.Focus()
+    End Sub
+
+    Private Sub ToolStripMenuItem23_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem23.Click
+        My.Forms.OptionsDialog.ShowDialog()
+        üóòûð4êö5êøeæzçàc7pn()
+    End Sub
+
+    Private Sub ToolStripMenuItem28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem28.Click
+        MsgBox(Application.ProductName & vbCrLf & "Version " & Application.ProductVersion, MsgBoxStyle.Information, "About " & Application.ProductName)
+    End Sub
+
+    Private Sub ToolStripMenuItem21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem21.Click, ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        Me.Show()
     End Sub
 End Class

@@ -320,7 +320,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
             ' The blank test below runs on the decrypted text, not the raw line.
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
             ' Lines that are empty or only whitespace after decrypting are skipped. Kept lines are
             ' stored untrimmed, so a leading space becomes the character the Sort bins on.
             If sTemp.Trim <> "" Then
@@ -353,7 +353,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
             If sTemp.Trim <> "" Then
                 iCount += 1
                 AmericanWordList(iCount - 1) = sTemp
@@ -385,7 +385,7 @@ Module modLanguages
         Dim iCount As Integer
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -420,7 +420,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\AKS.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
             If sTemp.Trim <> "" Then
                 iCount += 1
                 AfrikaansWordList(iCount - 1) = sTemp
@@ -447,7 +447,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\CTN.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
             If sTemp.Trim <> "" Then
                 iCount += 1
                 CroatianWordList(iCount - 1) = sTemp
@@ -474,7 +474,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\CZC.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -501,7 +501,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\DNH.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -529,7 +529,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\HLD.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -559,7 +559,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -588,7 +588,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\FRH.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -619,7 +619,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -649,7 +649,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -679,7 +679,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -708,7 +708,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -737,7 +737,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
 
             If sTemp.Trim <> "" Then
@@ -767,7 +767,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -796,7 +796,7 @@ Module modLanguages
 
         While ReadINI.EndOfStream = False
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
 
             If sTemp.Trim <> "" Then
@@ -827,7 +827,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -857,7 +857,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -885,7 +885,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\ROM.dat", System.Text.Encoding.Default)
 
         While ReadINI.EndOfStream = False
-            sTemp = DecryptLine(ReadINI.ReadLine)
+            sTemp = DecodeText(ReadINI.ReadLine)
 
 
             If sTemp.Trim <> "" Then
@@ -916,7 +916,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1
@@ -946,7 +946,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
 
             If sTemp.Trim <> "" Then
@@ -977,7 +977,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
 
             If sTemp.Trim <> "" Then
@@ -1008,7 +1008,7 @@ Module modLanguages
         While ReadINI.EndOfStream = False
 
 
-            sTemp = DecryptLine(ReadINI.ReadLine) ' decrypt sentence
+            sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
             If sTemp.Trim <> "" Then
                 iCount += 1

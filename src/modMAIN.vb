@@ -24,6 +24,10 @@ Module modMAIN
     Public ProductUrl As String = "http://software.vendor.example/fb/light/"
     Public ActivationUrl As String = "http://software.vendor.example/fb/light/activate/"
     Public PendingFlag As Boolean = False
+    ''' <summary>
+    ''' True makes LoadLanguages load and bin the 24 word lists.
+    ''' </summary>
+    Public global_var_WordChecker_init As Boolean = False
     Public EnterpriseSizes() As String = {"Unknown", "Small, Single Proprietor or Small, Privately-Owned", "Small Enterprise", "Small-to-Medium Enterprise", "Medium Enterprise", "Medium-to-Large Enterprise", "Large Enterprise or Corporation"}
     Public EstablishmentPeriods() As String = {"Unknown", "Newly-Established  (1 Year or Less)", "Established  (2-4 Years)", "Well-Established  (5-9 Years)", "Long-Established  (10+ Years)"}
 
@@ -43,7 +47,7 @@ Module modMAIN
             RegistryCode = HardwareId & "00"
             FileCode = HardwareId & "00"
             StoredMachineCode = ProductPrefix & "-" & MakeMachineCode(HardwareId)
-            My.Forms.frmLicence.SaveLicenceSettings()
+            My.Forms.ÿöþëåc2.ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
             WriteInfFile(FileCode)
         ElseIf RegistryCode.ToLower() = "inf" And FileCode.ToLower() <> "inf" Or RegistryCode.ToLower() <> "inf" And FileCode.ToLower() = "inf" Or (RegistryCode <> FileCode Or RegistryCode.Length <> 12 Or FileCode.Length <> 12) Or StoredMachineCode <> MachineCode Then
             ActivationRequired = True
@@ -51,13 +55,13 @@ Module modMAIN
             RegistryCode = HardwareId & Format(UsageCount, "00")
             FileCode = HardwareId & Format(UsageCount, "00")
             StoredMachineCode = ProductPrefix & "-" & MakeMachineCode(HardwareId)
-            My.Forms.frmLicence.SaveLicenceSettings()
+            My.Forms.ÿöþëåc2.ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
             WriteInfFile(FileCode)
             MsgBox("Registry keys were changed, you may need to re-activate this product with your " & Application.ProductName & " Activation Key" & vbCrLf & "If the problem persists, please try un-installing and re-installing " & Application.ProductName, MsgBoxStyle.Information)
         ElseIf RegistryCode.StartsWith(Left(HardwareId, 5)) Then
             RegistryCode = HardwareId & Format(UsageCount, "00")
             FileCode = HardwareId & Format(UsageCount, "00")
-            My.Forms.frmLicence.SaveLicenceSettings()
+            My.Forms.ÿöþëåc2.ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
             WriteInfFile(FileCode)
         Else
             ActivationRequired = True
@@ -65,7 +69,7 @@ Module modMAIN
             RegistryCode = HardwareId & Format(UsageCount, "00")
             FileCode = HardwareId & Format(UsageCount, "00")
             StoredMachineCode = ProductPrefix & "-" & MakeMachineCode(HardwareId)
-            My.Forms.frmLicence.SaveLicenceSettings()
+            My.Forms.ÿöþëåc2.ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
             WriteInfFile(FileCode)
             MsgBox("Your computer system does not match the one for which the " & Application.ProductName & " Activation Key was issued." & vbCrLf & "Please Activate this product, or if you have recently upgraded your system then please contact renrono Systems to obtain a new Activation Key.", MsgBoxStyle.Information)
         End If
@@ -376,6 +380,26 @@ Module modMAIN
         Public RangeStart As Long
         Public RangeEnd As Long
         Public Country As String
+    End Structure
+
+    ''' <summary>
+    ''' A link of a page: its address, its text, and whether it is a refresh (content) or a frame
+    ''' (source) link.
+    ''' </summary>
+    Public Structure íý6qvuó
+        Public uåö As String
+        Public pbäbzwü As String
+        Public èíúöímîväij As Boolean
+        Public øuxîñähæÿãüâófîx As Boolean
+    End Structure
+
+    ''' <summary>
+    ''' A tag of a page: its name, its attributes and the text that follows it.
+    ''' </summary>
+    Public Structure HTMLTagList
+        Public xnîùûûí As String
+        Public méôçsèoè5j() As String
+        Public näíéïîm1ùuüörfê7 As String
     End Structure
 
     Public Structure ItemRecord

@@ -523,9 +523,9 @@ Partial Public Class aaèyëùwrrmïór
     ''' </summary>
     Private Function LookupIpRange(ByVal ipNumber As Long) As String
         Dim rangeIndex As Integer
-        For rangeIndex = 0 To åègìwjöpzkd
-            If ipNumber >= øõûúyh(rangeIndex).wóèãñçû And ipNumber <= øõûúyh(rangeIndex).ýj9ø5 Then
-                LookupIpRange = øõûúyh(rangeIndex).ãdi8äþêcmhý.ToLower
+        For rangeIndex = 0 To RecordCount
+            If ipNumber >= IpRanges(rangeIndex).RangeStart And ipNumber <= IpRanges(rangeIndex).RangeEnd Then
+                LookupIpRange = IpRanges(rangeIndex).Country.ToLower
                 Exit Function
             End If
         Next
