@@ -282,12 +282,12 @@ Partial Public Class ÿöþëåc2
     End Sub
 
     Private Sub kàdöànâåùäâymmiêvr4æyrqøj(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
-        Process.Start(ProductUrl)
+        OpenDocument(ProductUrl)
     End Sub
 
     Private Sub t0lö50íj1xâxímóu1ñ1áûüpqp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem25.Click
         ' The relative file name resolves against the current working directory.
-        Process.Start("Firebird Help.chm")
+        OpenDocument("Firebird Help.chm")
     End Sub
 
     ''' <summary>
@@ -383,11 +383,13 @@ Partial Public Class ÿöþëåc2
         TextBox6.Text = assessment.Title
         TextBox4.Text = CStr(level)
         LinkLabel1.Text = "http://" & assessment.âaõwùéeþme
-        Dim flagKey As String = assessment.ìzçmféûb.ToUpper & ".gif"
-        If ImageList1.Images.ContainsKey(flagKey) Then PictureBox11.Image = ImageList1.Images(flagKey)
-        Label15.Text = If(assessment.ìzçmféûb = "", "-", assessment.ìzçmféûb.ToUpper)
+        LinkLabel1.Visible = True
+        Dim countryCode As String = If(assessment.ìzçmféûb, "").ToUpper
+        If ImageList1.Images.ContainsKey(countryCode & ".gif") Then PictureBox11.Image = ImageList1.Images(countryCode & ".gif")
+        Label15.Text = If(countryCode = "", "-", countryCode)
         ToolTip1.SetToolTip(PictureBox11, assessment.CountryName)
         TextBox7.Text = assessment.Findings
+        ToolTip1.SetToolTip(TextBox7, assessment.Findings)
     End Sub
 
     Private Sub assessment_PartDone(ByVal part As String) Handles assessment.PartDone
@@ -404,6 +406,7 @@ Partial Public Class ÿöþëåc2
         TextBox4.Text = ""
         TextBox7.Text = ""
         LinkLabel1.Text = "?"
+        LinkLabel1.Visible = False
         Label15.Text = "-"
         PictureBox11.Image = Nothing
     End Sub
@@ -432,6 +435,18 @@ Partial Public Class ÿöþëåc2
 
     Private Sub ToolStripMenuItem21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem21.Click, ExitToolStripMenuItem.Click
         Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens a document or web address with the desktop's opener. Mono 6 no longer hands such a
+    ''' start to xdg-open itself, so that is asked for by name when the shell start fails.
+    ''' </summary>
+    Private Sub OpenDocument(ByVal target As String)
+        Try
+            Process.Start(target)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & target & """")
+        End Try
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click

@@ -1,0 +1,28 @@
+Public Class MenuTests
+    <Fact>
+    Public Sub HelpMenuOpensHelpAndUpdatesAndShowsAbout()
+        FreshInstall()
+        Dim window = OpenWindow()
+        Dim opened = IO.Path.Combine(IO.Path.GetTempPath(), "opened-" & Guid.NewGuid.ToString & ".txt")
+        Environment.SetEnvironmentVariable("OPENED", opened)
+        Environment.SetEnvironmentVariable("PATH", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "opener")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        window.ToolStripMenuItem25.PerformClick()
+        window.ToolStripMenuItem27.PerformClick()
+        Threading.Thread.Sleep(500)
+        Assert.Equal({"Firebird Help.chm", ProductUrl}, IO.File.ReadAllLines(opened))
+        Assert.True(IO.File.Exists("Firebird Help.chm"))
+        Assert.Equal({"About Trust Assessor"}, ClosingDialogs(Sub() window.ToolStripMenuItem28.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub TrayOpenShowsTheWindowAndExitClosesIt()
+        FreshInstall()
+        Dim window = OpenWindow()
+        window.Hide()
+        window.ToolStripMenuItem1.PerformClick()
+        Assert.True(window.Visible)
+        window.ToolStripMenuItem21.PerformClick()
+        Assert.True(window.IsDisposed)
+    End Sub
+End Class
