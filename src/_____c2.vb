@@ -430,7 +430,7 @@ Partial Public Class ÿöþëåc2
     End Sub
 
     Private Sub ToolStripMenuItem28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem28.Click
-        MsgBox(Application.ProductName & vbCrLf & "Version " & Application.ProductVersion, MsgBoxStyle.Information, "About " & Application.ProductName)
+        MsgBox(Application.ProductName & vbCrLf & "Version " & My.Application.Info.Version.ToString, MsgBoxStyle.Information, "About " & Application.ProductName)
     End Sub
 
     Private Sub ToolStripMenuItem21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem21.Click, ExitToolStripMenuItem.Click
