@@ -601,53 +601,34 @@ NextSentence: Next sentenceIndex
     End Function
 
     Private Function rßêvcþdöfïhhôøk(ByVal word As String) As Boolean
-        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
-        If letterIndex < 0 Then Return False
-        If letterIndex > 25 Then letterIndex -= 126
-        If letterIndex > 57 Then Return False
-        If letterIndex < 0 Then Return False
-        word = word.ToLower
-        For wordIndex = 0 To SlovakianLetterCount(letterIndex)
-            If word = BasicSlovakianWords(letterIndex, wordIndex) Then Return True
-        Next wordIndex
-        Return False
+        Return IsInLetterBins(word, SlovakianLetterCount, BasicSlovakianWords)
     End Function
 
     Private Function õcàdûâð0gáöê(ByVal word As String) As Boolean
-        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
-        If letterIndex < 0 Then Return False
-        If letterIndex > 25 Then letterIndex -= 126
-        If letterIndex > 57 Then Return False
-        If letterIndex < 0 Then Return False
-        word = word.ToLower
-        For wordIndex = 0 To GaelicLetterCount(letterIndex)
-            If word = BasicGaelicWords(letterIndex, wordIndex) Then Return True
-        Next wordIndex
-        Return False
+        Return IsInLetterBins(word, GaelicLetterCount, BasicGaelicWords)
     End Function
 
     Private Function yvâûägqjyàtïazns(ByVal word As String) As Boolean
-        Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
-        If letterIndex < 0 Then Return False
-        If letterIndex > 25 Then letterIndex -= 126
-        If letterIndex > 57 Then Return False
-        If letterIndex < 0 Then Return False
-        word = word.ToLower
-        For wordIndex = 0 To IndonesianLetterCount(letterIndex)
-            If word = BasicIndonesianWords(letterIndex, wordIndex) Then Return True
-        Next wordIndex
-        Return False
+        Return IsInLetterBins(word, IndonesianLetterCount, BasicIndonesianWords)
     End Function
 
     Private Function áosÿgþáeîjé(ByVal word As String) As Boolean
+        Return IsInLetterBins(word, MalayLetterCount, BasicMalayWords)
+    End Function
+
+    ''' <summary>
+    ''' The checker of the lists whose Sort routines bin 58 initials (first bound 57), as the
+    ''' Danish one does: the word is looked for in the bin of its initial.
+    ''' </summary>
+    Private Function IsInLetterBins(ByVal word As String, ByVal letterCounts() As Integer, ByVal bins(,) As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
         If letterIndex > 57 Then Return False
         If letterIndex < 0 Then Return False
         word = word.ToLower
-        For wordIndex = 0 To MalayLetterCount(letterIndex)
-            If word = BasicMalayWords(letterIndex, wordIndex) Then Return True
+        For wordIndex = 0 To letterCounts(letterIndex)
+            If word = bins(letterIndex, wordIndex) Then Return True
         Next wordIndex
         Return False
     End Function

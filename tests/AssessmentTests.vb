@@ -107,5 +107,7 @@ Public Class AssessmentTests
         Assert.Equal("Uncertain", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
         assessment.êâkfdõñq = {"Wir haben heute keine Zeit, weil wir mit unseren Kindern nach Hause gehen und dort zusammen essen wollen, aber morgen werden wir wieder bei euch sein und dann können wir über alles reden."}
         Assert.Equal("German", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
+        assessment.êâkfdõñq = {"Saya sudah bilang kepada mereka bahwa kami akan datang nanti untuk membantu dengan semua pekerjaan yang harus dilakukan sebelum hari raya tiba, tetapi mereka belum menjawab."}
+        Assert.Equal("Indonesian", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
     End Sub
 End Class
