@@ -104,7 +104,7 @@ Partial Public Class aaèyëùwrrmïór
         SecondarySuffixName = LookupSecondarySuffixName(ìaój8nsecondarysuffix)
         RaiseEvent PartDone("domain")
 
-        kãéöméûaz = ResolveIpAddress(âaõwùéeþme)
+        kãéöméûaz = ResolveIpAddress(çûúëåk0çddè)
         ßpõíáëôé = IpToNumber(kãéöméûaz)
         ìzçmféûb = LookupIpRange(ßpõíáëôé)
         CountryName = LookupPrefixName(ìzçmféûb)

@@ -50,7 +50,7 @@ Public Class aîdsëøbêçüg
     End Sub
 
     Private Sub ActivationLink_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles ActivationLink.LinkClicked
-        Process.Start(ActivationUrl)
+        My.Forms.ÿöþëåc2.OpenDocument(ActivationUrl)
     End Sub
 End Class
 

@@ -385,7 +385,7 @@ Partial Public Class ÿöþëåc2
         LinkLabel1.Text = "http://" & assessment.âaõwùéeþme
         LinkLabel1.Visible = True
         Dim countryCode As String = If(assessment.ìzçmféûb, "").ToUpper
-        If ImageList1.Images.ContainsKey(countryCode & ".gif") Then PictureBox11.Image = ImageList1.Images(countryCode & ".gif")
+        If ImageList1.Images.ContainsKey(countryCode & ".gif") Then PictureBox11.Image = ImageList1.Images(countryCode & ".gif") : PictureBox11.Visible = True
         Label15.Text = If(countryCode = "", "-", countryCode)
         ToolTip1.SetToolTip(PictureBox11, assessment.CountryName)
         TextBox7.Text = assessment.Findings
@@ -409,6 +409,7 @@ Partial Public Class ÿöþëåc2
         LinkLabel1.Visible = False
         Label15.Text = "-"
         PictureBox11.Image = Nothing
+        PictureBox11.Visible = False
     End Sub
 
     ''' <summary>
@@ -441,7 +442,7 @@ Partial Public Class ÿöþëåc2
     ''' Opens a document or web address with the desktop's opener. Mono 6 no longer hands such a
     ''' start to xdg-open itself, so that is asked for by name when the shell start fails.
     ''' </summary>
-    Private Sub OpenDocument(ByVal target As String)
+    Friend Sub OpenDocument(ByVal target As String)
         Try
             Process.Start(target)
         Catch ex As System.ComponentModel.Win32Exception

@@ -48,7 +48,7 @@ Public Class AssessmentTests
     End Sub
 
     <Fact>
-    Public Sub SiteWithoutArchiveMatchesScoresNone()
+    Public Sub SiteWithoutArchiveMatchesScoresNoneAndWwwHostResolvesByItsBareName()
         FreshInstall()
         OpenWindow()
         Dim assessment As New aaèyëùwrrmïór
@@ -56,6 +56,11 @@ Public Class AssessmentTests
         Assert.Equal(0, assessment.píááðsfåí2ró8mónsçjñÿb)
         Assert.Equal(0, assessment.è3qïéíiióálïoè1tê2ó4)
         Assert.True(assessment.ParkedDomain)
+        IO.Directory.CreateDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost"))
+        IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost", "index.html"), "<html><head><title>Local</title></head><body>A page served on this machine.</body></html>")
+        assessment = New aaèyëùwrrmïór
+        assessment.Assess("Local", "www.localhost", "", True, 0, 0, "127.0.0.1", Web.Port, True, False)
+        Assert.Equal("127.0.0.1", assessment.kãéöméûaz)
     End Sub
 
     <Fact>

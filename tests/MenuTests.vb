@@ -1,6 +1,6 @@
 Public Class MenuTests
     <Fact>
-    Public Sub HelpMenuOpensHelpAndUpdatesAndShowsAbout()
+    Public Sub HelpMenuOpensHelpUpdatesAndActivationLinkAndShowsAbout()
         FreshInstall()
         Dim window = OpenWindow()
         Dim opened = IO.Path.Combine(IO.Path.GetTempPath(), "opened-" & Guid.NewGuid.ToString & ".txt")
@@ -9,8 +9,9 @@ Public Class MenuTests
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         window.ToolStripMenuItem25.PerformClick()
         window.ToolStripMenuItem27.PerformClick()
+        CallPrivate(New aîdsëøbêçüg, "ActivationLink_LinkClicked", Nothing, Nothing)
         Threading.Thread.Sleep(500)
-        Assert.Equal({"Firebird Help.chm", ProductUrl}, IO.File.ReadAllLines(opened))
+        Assert.Equal({"Firebird Help.chm", ProductUrl, ActivationUrl}, IO.File.ReadAllLines(opened))
         Assert.True(IO.File.Exists("Firebird Help.chm"))
         Assert.Equal({"About Trust Assessor"}, ClosingDialogs(Sub() window.ToolStripMenuItem28.PerformClick()))
     End Sub
