@@ -71,8 +71,8 @@ Module modLanguages
     Public BasicEnglishWords(39, 1) As String
 
     ''' <summary>
-    ''' This holds words per bin for 58 bins (0 to 57). Nothing here clears it, so it must be zero
-    ''' before SortEnglishWords runs.
+    ''' This holds words per bin for 58 bins (0 to 57). SortEnglishWords clears it before it counts,
+    ''' so the word lists can be loaded again in one session.
     ''' </summary>
     Public EnglishLetterCount(57) As Integer
 
@@ -317,6 +317,7 @@ Module modLanguages
         Dim sTemp As String
         Dim iCount As Integer
 
+        ReDim EnglishWordList(90000)
         While ReadINI.EndOfStream = False
 
             ' The blank test below runs on the decrypted text, not the raw line.
@@ -351,6 +352,7 @@ Module modLanguages
         Dim sTemp As String
         Dim iCount As Integer
 
+        ReDim AmericanWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -384,6 +386,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\ENB.dat", System.Text.Encoding.Default)
         Dim iCount As Integer
 
+        ReDim BritishWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
 
@@ -419,6 +422,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\AKS.dat", System.Text.Encoding.Default)
 
+        ReDim AfrikaansWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
             If sTemp.Trim <> "" Then
@@ -446,6 +450,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\CTN.dat", System.Text.Encoding.Default)
 
+        ReDim CroatianWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
             If sTemp.Trim <> "" Then
@@ -473,6 +478,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\CZC.dat", System.Text.Encoding.Default)
 
+        ReDim CzechWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
 
@@ -500,6 +506,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\DNH.dat", System.Text.Encoding.Default)
 
+        ReDim DanishWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
 
@@ -528,6 +535,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\HLD.dat", System.Text.Encoding.Default)
 
+        ReDim DutchWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
 
@@ -557,6 +565,7 @@ Module modLanguages
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\FNH.dat", System.Text.Encoding.Default)
 
 
+        ReDim FinnishWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine)
@@ -587,6 +596,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\FRH.dat", System.Text.Encoding.Default)
 
+        ReDim FrenchWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
 
@@ -617,6 +627,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\GER.dat", System.Text.Encoding.Default)
 
+        ReDim GermanWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -646,6 +657,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\HUN.dat", System.Text.Encoding.Default)
 
+        ReDim HungarianWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -676,6 +688,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\ITL.dat", System.Text.Encoding.Default)
 
+        ReDim ItalianWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -706,6 +719,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\NWE.dat", System.Text.Encoding.Default)
 
+        ReDim NorwegianWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -735,6 +749,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\POL.dat", System.Text.Encoding.Default)
 
+        ReDim PolishWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -765,6 +780,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\POR.dat", System.Text.Encoding.Default)
 
+        ReDim PortugueseWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -794,6 +810,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\SPN.dat", System.Text.Encoding.Default)
 
+        ReDim SpanishWordList(90000)
         While ReadINI.EndOfStream = False
 
             sTemp = DecodeText(ReadINI.ReadLine) ' decrypt sentence
@@ -824,6 +841,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\SWE.dat", System.Text.Encoding.Default)
 
+        ReDim SwedishWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -854,6 +872,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\TUR.dat", System.Text.Encoding.Default)
 
+        ReDim TurkishWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -884,6 +903,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\ROM.dat", System.Text.Encoding.Default)
 
+        ReDim RomanianWordList(90000)
         While ReadINI.EndOfStream = False
             sTemp = DecodeText(ReadINI.ReadLine)
 
@@ -913,6 +933,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\SVK.dat", System.Text.Encoding.Default)
 
+        ReDim SlovakianWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -943,6 +964,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\GAL.dat", System.Text.Encoding.Default)
 
+        ReDim GaelicWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -974,6 +996,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\IND.dat", System.Text.Encoding.Default)
 
+        ReDim IndonesianWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -1005,6 +1028,7 @@ Module modLanguages
 
         Dim ReadINI As New IO.StreamReader(My.Application.Info.DirectoryPath & "\Data\MLY.dat", System.Text.Encoding.Default)
 
+        ReDim MalayWordList(90000)
         While ReadINI.EndOfStream = False
 
 
@@ -1037,10 +1061,9 @@ Module modLanguages
         ' Int(59999 / 6) + 1 = 10000, so each bin holds 10001 words. A letter with more throws. An
         ' empty list gives Int(-1 / 6) + 1 = 0, one slot.
         ReDim BasicMalayWords(57, CInt(Int(UBound(MalayWordList) / 6) + 1))
+        ReDim MalayLetterCount(57)
 
 
-        ' MalayLetterCount is not cleared here, so bin positions assume every count is zero on
-        ' entry. Running this twice for one load would shift words past the end of their bins.
         For i As Integer = 0 To UBound(MalayWordList) ' sort into bins by first letter
 
             ' The bin is the first character's code minus 97: 'a' is 0 and 'z' is 25. A first
@@ -1086,6 +1109,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 6) + 1 = 10000, so 10001 words per bin.
         ReDim BasicGaelicWords(57, CInt(Int(UBound(GaelicWordList) / 6) + 1))
+        ReDim GaelicLetterCount(57)
 
 
         For i As Integer = 0 To UBound(GaelicWordList) ' sort into bins by first letter
@@ -1122,6 +1146,7 @@ Module modLanguages
         ' With no remap the bin is the code minus 97, so codes 97 to 133 fit the first bound of
         ' 36. Example: 60,000 words give Int(59999 / 7.5) + 1 = 8000, so 8001 words per bin.
         ReDim BasicCroatianWords(36, CInt(Int(UBound(CroatianWordList) / 7.5) + 1))
+        ReDim CroatianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(CroatianWordList) ' sort into bins by first letter
@@ -1155,6 +1180,7 @@ Module modLanguages
         ' With no remap, codes 97 to 133 fit the first bound of 36. Example: 60,000 words give
         ' Int(59999 / 6.9) + 1 = 8696, so 8697 words per bin.
         ReDim BasicAfrikaansWords(36, CInt(Int(UBound(AfrikaansWordList) / 6.9) + 1))
+        ReDim AfrikaansLetterCount(57)
 
 
         For i As Integer = 0 To UBound(AfrikaansWordList) ' sort into bins by first letter
@@ -1187,6 +1213,7 @@ Module modLanguages
         ' With no remap, codes 97 to 133 fit the first bound of 36. Example: 60,000 words give
         ' Int(59999 / 7.5) + 1 = 8000, so 8001 words per bin.
         ReDim BasicCzechWords(36, CInt(Int(UBound(CzechWordList) / 7.5) + 1))
+        ReDim CzechLetterCount(57)
 
 
         For i As Integer = 0 To UBound(CzechWordList) ' sort into bins by first letter
@@ -1219,6 +1246,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give 8000, so
         ' 8001 words per bin.
         ReDim BasicDanishWords(57, CInt(Int(UBound(DanishWordList) / 7.5) + 1))
+        ReDim DanishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(DanishWordList) ' sort into bins by first letter
@@ -1256,6 +1284,7 @@ Module modLanguages
         ' The first bound of 30 takes remapped codes up to 253. Example: 60,000 words give
         ' Int(59999 / 7.5) + 1 = 8000.
         ReDim BasicDutchWords(30, CInt(Int(UBound(DutchWordList) / 7.5) + 1))
+        ReDim DutchLetterCount(57)
 
 
         For i As Integer = 0 To UBound(DutchWordList) ' sort into bins by first letter
@@ -1293,6 +1322,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give 8000, so
         ' 8001 words per bin.
         ReDim BasicFinnishWords(57, CInt(Int(UBound(FinnishWordList) / 7.5) + 1))
+        ReDim FinnishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(FinnishWordList) ' sort into bins by first letter
@@ -1330,6 +1360,7 @@ Module modLanguages
         ' The first bound of 36 takes remapped codes up to 259, and counts go to 57, so a code
         ' from 260 to 280 is counted and then throws on assignment.
         ReDim BasicFrenchWords(36, CInt(Int(UBound(FrenchWordList) / 7.5) + 1))
+        ReDim FrenchLetterCount(57)
 
 
         For i As Integer = 0 To UBound(FrenchWordList) ' sort into bins by first letter
@@ -1367,6 +1398,7 @@ Module modLanguages
         ' The first bound of 36 takes remapped codes up to 259; a code from 260 to 280 is counted
         ' and then throws on assignment.
         ReDim BasicGermanWords(36, CInt(Int(UBound(GermanWordList) / 7.5) + 1))
+        ReDim GermanLetterCount(57)
 
 
         For i As Integer = 0 To UBound(GermanWordList) ' sort into bins by first letter
@@ -1401,6 +1433,7 @@ Module modLanguages
         ' The first bound of 36 takes remapped codes up to 259. Example: 60,000 words give 8001
         ' words per bin.
         ReDim BasicHungarianWords(36, CInt(Int(UBound(HungarianWordList) / 7.5) + 1))
+        ReDim HungarianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(HungarianWordList) ' sort into bins by first letter
@@ -1435,6 +1468,7 @@ Module modLanguages
         ' The first bound of 27 takes remapped codes up to 250. Example: 60,000 words give
         ' Int(59999 / 7.5) + 1 = 8000.
         ReDim BasicItalianWords(27, CInt(Int(UBound(ItalianWordList) / 7.5) + 1))
+        ReDim ItalianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(ItalianWordList) ' sort into bins by first letter
@@ -1472,6 +1506,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 6.9) + 1 = 8696, so 8697 words per bin.
         ReDim BasicNorwegianWords(57, CInt(Int(UBound(NorwegianWordList) / 6.9) + 1))
+        ReDim NorwegianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(NorwegianWordList) ' sort into bins by first letter
@@ -1509,6 +1544,7 @@ Module modLanguages
         ' The first bound of 36 takes remapped codes up to 259. Example: 60,000 words give 8001
         ' words per bin.
         ReDim BasicPolishWords(36, CInt(Int(UBound(PolishWordList) / 7.5) + 1))
+        ReDim PolishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(PolishWordList) ' sort into bins by first letter
@@ -1547,6 +1583,7 @@ Module modLanguages
         ' The first bound of 27 takes remapped codes up to 250. Example: 60,000 words give
         ' Int(59999 / 6) + 1 = 10000, so 10001 words per bin.
         ReDim BasicPortugueseWords(27, CInt(Int(UBound(PortugueseWordList) / 6) + 1))
+        ReDim PortugueseLetterCount(57)
 
 
         For i As Integer = 0 To UBound(PortugueseWordList) ' sort into bins by first letter
@@ -1582,6 +1619,7 @@ Module modLanguages
         ' The first bound of 27 takes remapped codes up to 250. Example: 60,000 words give 8001
         ' words per bin.
         ReDim BasicSpanishWords(27, CInt(Int(UBound(SpanishWordList) / 7.5) + 1))
+        ReDim SpanishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(SpanishWordList) ' sort into bins by first letter
@@ -1618,6 +1656,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 6.9) + 1 = 8696.
         ReDim BasicSwedishWords(57, CInt(Int(UBound(SwedishWordList) / 6.9) + 1))
+        ReDim SwedishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(SwedishWordList) ' sort into bins by first letter
@@ -1654,6 +1693,7 @@ Module modLanguages
         ' The first bound of 36 takes remapped codes up to 259. Example: 60,000 words give 8001
         ' words per bin.
         ReDim BasicTurkishWords(36, CInt(Int(UBound(TurkishWordList) / 7.5) + 1))
+        ReDim TurkishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(TurkishWordList) ' sort into bins by first letter
@@ -1692,6 +1732,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 3) + 1 = 20000, so 20001 words per bin.
         ReDim BasicRomanianWords(57, CInt(Int(UBound(RomanianWordList) / 3) + 1))
+        ReDim RomanianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(RomanianWordList) ' sort into bins by first letter
@@ -1726,6 +1767,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 3) + 1 = 20000, so 20001 words per bin.
         ReDim BasicSlovakianWords(57, CInt(Int(UBound(SlovakianWordList) / 3) + 1))
+        ReDim SlovakianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(SlovakianWordList) ' sort into bins by first letter
@@ -1762,6 +1804,7 @@ Module modLanguages
         ' With no remap, only 'a' to 'z' fit the first bound of 25. Example: 60,000 words give
         ' Int(59999 / 8.1) + 1 = 7408, so 7409 words per bin.
         ReDim BasicEnglishWords(25, CInt(Int(UBound(EnglishWordList) / 8.1) + 1))
+        ReDim EnglishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(EnglishWordList) ' sort into bins by first letter
@@ -1794,6 +1837,7 @@ Module modLanguages
         ' words give Int(59999 / 3) + 1 = 20000, so 20001 words per bin. Only 'a' to 'z' fit the
         ' first bound of 25.
         ReDim BasicEnglishWordsAmerican(25, CInt(Int(UBound(AmericanWordList) / 3) + 1))
+        ReDim AmericanLetterCount(57)
 
 
         For i As Integer = 0 To UBound(AmericanWordList) ' sort into bins by first letter
@@ -1825,6 +1869,7 @@ Module modLanguages
         ' The list includes all English words. Example: 60,000 words give Int(59999 / 3) + 1 =
         ' 20000, so 20001 words per bin. Only 'a' to 'z' fit the first bound of 25.
         ReDim BasicEnglishWordsBritish(25, CInt(Int(UBound(BritishWordList) / 3) + 1))
+        ReDim BritishLetterCount(57)
 
 
         For i As Integer = 0 To UBound(BritishWordList) ' sort into bins by first letter
@@ -1856,6 +1901,7 @@ Module modLanguages
         ' Remapped codes up to 280 fit the first bound of 57. Example: 60,000 words give Int(59999
         ' / 6) + 1 = 10000, so 10001 words per bin.
         ReDim BasicIndonesianWords(57, CInt(Int(UBound(IndonesianWordList) / 6) + 1))
+        ReDim IndonesianLetterCount(57)
 
 
         For i As Integer = 0 To UBound(IndonesianWordList) ' sort into bins by first letter

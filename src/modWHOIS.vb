@@ -165,7 +165,7 @@ Partial Public Class aaèyëùwrrmïór
             If links(i).øuxîñähæÿãüâófîx = True Then
                 currentIndex = currentIndex + 1
                 sources(currentIndex - 1) = links(i).uåö
-                If i > 12 Then Exit For
+                If currentIndex > 12 Then Exit For
             End If
         Next i
         ' With no source links this yields a zero-length array.
@@ -202,7 +202,7 @@ Partial Public Class aaèyëùwrrmïór
         Dim expectUrl As Boolean, expectCount As Integer
         Dim prevAttr As String = ""
 
-        If html = "" Then ReDim links(0) : Return links
+        If html.Trim = "" Then ReDim links(0) : Return links
         tags = ParseHtmlTags(html)
         For i = 0 To UBound(tags)
             tagName = tags(i).xnîùûûí.Replace("<", "").Replace(">", "").Trim
@@ -261,7 +261,7 @@ Partial Public Class aaèyëùwrrmïór
                             Else
                                 ' A token such as 0;url=/next gives /next.
                                 If Mid(attr, 1 + 2, 4) = "url=" Then
-                                    links(linkCount).uåö = Mid(attr, 1 + 4).Replace("""", "").Trim
+                                    links(linkCount).uåö = Mid(attr, 1 + 6).Replace("""", "").Trim
                                 Else
                                     links(linkCount).uåö = attr.Replace("""", "").Trim
                                 End If
@@ -271,7 +271,7 @@ Partial Public Class aaèyëùwrrmïór
                                 Exit For
                             End If
                         ElseIf attr.StartsWith("href") Or attr.StartsWith("url") Then
-                            expectUrl = True
+                            expectUrl = True : expectCount = 0
                         End If
                         prevAttr = attr
                     Next icount
@@ -282,7 +282,7 @@ Partial Public Class aaèyëùwrrmïór
                     ' are never returned.
                     If Not links(linkCount).uåö.StartsWith("javascript") And Not links(linkCount).uåö.StartsWith("#") And _
                         Not links(linkCount).uåö.EndsWith(".msi") And Not links(linkCount).uåö.EndsWith(".exe") And Not links(linkCount).uåö.EndsWith(".zip") Then
-                        If Not links(linkCount).uåö.StartsWith("http://") Then
+                        If Not System.Text.RegularExpressions.Regex.IsMatch(links(linkCount).uåö, "^[a-z][a-z0-9+.-]*:") Then
                             If links(linkCount).uåö.StartsWith("/") Then
                                 links(linkCount).uåö = "http://" & domain & links(linkCount).uåö
                             Else
@@ -300,8 +300,8 @@ Partial Public Class aaèyëùwrrmïór
                 End If
             End If
         Next i
-        ' Empty html returns one blank entry, but html with no usable links returns a zero-length
-        ' array.
+        ' Empty or blank html returns one blank entry, but html with no usable links returns a
+        ' zero-length array.
         linkCount = linkCount - 1
         ReDim Preserve links(linkCount)
 
@@ -315,12 +315,12 @@ Partial Public Class aaèyëùwrrmïór
         Dim tagMatches As System.Text.RegularExpressions.MatchCollection
         Dim tags() As HTMLTagList
         Dim tagCount As Integer, attrCount As Integer, textIndex As Integer
-        ' Fixed room for 15001 tags and 601 attributes per tag.
-        ReDim tags(15000)
+        ' Room for 601 attributes per tag; the tag array is sized to the tags found.
         Const MaxAttributes As Integer = 600
         Dim att_array(MaxAttributes) As String, tempatt_array(MaxAttributes) As String
         If html.Trim = "" Then ReDim tags(0) : Return tags
         tagMatches = System.Text.RegularExpressions.Regex.Matches(html, "<[^>]*>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        ReDim tags(tagMatches.Count)
         Dim tagtxttag As System.Text.RegularExpressions.MatchCollection
         tagtxttag = System.Text.RegularExpressions.Regex.Matches(html, ">[^<]*<", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         For Each tagMatch As System.Text.RegularExpressions.Match In tagMatches
@@ -391,12 +391,12 @@ Partial Public Class aaèyëùwrrmïór
     Private Function ResolveIpAddress(ByVal domainName As String) As String
         Try
             Dim hostEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(domainName.Trim.ToLower)
-            Dim address As String = hostEntry.AddressList(0).ToString
+            Dim address As String = hostEntry.AddressList.First(Function(ip) ip.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork).ToString
             Return address
         Catch ex As Exception
             Try
                 Dim hostEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry("www." & domainName.Trim.ToLower)
-                Dim address As String = hostEntry.AddressList(0).ToString
+                Dim address As String = hostEntry.AddressList.First(Function(ip) ip.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork).ToString
                 Return address
             Catch ex2 As Exception
                 Return ""

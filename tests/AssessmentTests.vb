@@ -88,6 +88,14 @@ Public Class AssessmentTests
         Assert.Equal("Home", links(0).pbäbzwü)
         Assert.True(links(1).èíúöímîväij)
         Assert.True(links(2).øuxîñähæÿãüâófîx)
+        links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""https://secure.example/pay"">Pay</a>", "x.example"), modMAIN.íý6qvuó())
+        Assert.Equal("https://secure.example/pay", links(0).uåö)
+        Assert.Single(CType(CallPrivate(assessment, "ExtractLinks", "  " & vbCrLf, "x.example"), modMAIN.íý6qvuó()))
+        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Repeat("<p>", 15001)) & "<a href=""/last.html"">Last</a>", "x.example"), modMAIN.íý6qvuó())
+        Assert.Equal("http://x.example/last.html", links.Last.uåö)
+        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Range(1, 14).Select(Function(n) "<frame src=""f" & n & ".html"">")), "x.example"), modMAIN.íý6qvuó())
+        Dim sources = CType(CallPrivate(assessment, "GetSourceLinks", links), String())
+        Assert.Equal(Enumerable.Range(1, 13).Select(Function(n) "http://x.example/f" & n & ".html").ToArray, sources)
     End Sub
 
     <Fact>
@@ -101,9 +109,10 @@ Public Class AssessmentTests
     End Sub
 
     <Fact>
-    Public Sub LanguageIsChosenFromTheWordLists()
+    Public Sub LanguageIsChosenFromTheWordListsAfterASecondLoad()
         FreshInstall()
         OpenWindow()
+        LoadLanguages()
         Dim assessment As New aaèyëùwrrmïór
         Dim british = "Our organisation will analyse the colour of every centre that we have been asked to visit this year, and we will write to you about it."
         assessment.êâkfdõñq = {british}

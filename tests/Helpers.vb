@@ -26,19 +26,13 @@ Public Module Helpers
     End Sub
 
     ''' <summary>
-    ''' What a new process starts with: modMAIN's licence values and modLanguages' empty bins.
+    ''' What a new process starts with: modMAIN's licence values.
     ''' </summary>
     Public Sub Restart()
         If Global.FireBird.My.MyProject.Forms.ÿöþëåc2 IsNot Nothing Then Global.FireBird.My.MyProject.Forms.ÿöþëåc2.Dispose()
         Global.FireBird.My.MyProject.Forms.ÿöþëåc2 = Nothing
         RegistryCode = "INF" : FileCode = "INF" : UsageCount = 0 : RecordCount = 0
         IsActivated = False : ActivationRequired = False : StoredMachineCode = "" : EnteredActivationKey = ""
-        For Each field In GetType(modLanguages).GetFields().Where(Function(f) f.Name.EndsWith("LetterCount"))
-            Array.Clear(CType(field.GetValue(Nothing), Array), 0, 58)
-        Next
-        For Each field In GetType(modLanguages).GetFields().Where(Function(f) f.Name.EndsWith("WordList"))
-            field.SetValue(Nothing, New String(90000) {})
-        Next
     End Sub
 
     ''' <summary>
