@@ -29,12 +29,12 @@ Public Class OptionsDialog
 
     Private Sub OptionsDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         With My.Forms.ÿöþëåc2
-            AutoCompleteCheck.Checked = .ubrð1hûýðùâÿfáwèèîüß
-            HistoryListCheck.Checked = .fñùvçóiwhæwjüåäx
-            UseProxyCheck.Checked = .ò0zäúêíêõûïöçöôm
-            SystemProxyCheck.Checked = .rm0åahønywkãæñeønî
-            ProxyNameBox.Text = .ãîüúwhgäuìñë2üý9e
-            ProxyPortBox.Text = CStr(.l4ìôyõlrçúûûtdì2u)
+            AutoCompleteCheck.Checked = .EnableAutoComplete
+            HistoryListCheck.Checked = .UseSystemHistoryList
+            UseProxyCheck.Checked = .UseProxyServer
+            SystemProxyCheck.Checked = .UseSystemProxyServer
+            ProxyNameBox.Text = .ProxyServerName
+            ProxyPortBox.Text = CStr(.ProxyServerPort)
         End With
     End Sub
 
@@ -46,12 +46,12 @@ Public Class OptionsDialog
         Dim port As Integer
         If Not Integer.TryParse(ProxyPortBox.Text.Trim, port) Then Return False
         With My.Forms.ÿöþëåc2
-            .ubrð1hûýðùâÿfáwèèîüß = AutoCompleteCheck.Checked
-            .fñùvçóiwhæwjüåäx = HistoryListCheck.Checked
-            .ò0zäúêíêõûïöçöôm = UseProxyCheck.Checked
-            .rm0åahønywkãæñeønî = SystemProxyCheck.Checked
-            .ãîüúwhgäuìñë2üý9e = ProxyNameBox.Text.Trim
-            .l4ìôyõlrçúûûtdì2u = port
+            .EnableAutoComplete = AutoCompleteCheck.Checked
+            .UseSystemHistoryList = HistoryListCheck.Checked
+            .UseProxyServer = UseProxyCheck.Checked
+            .UseSystemProxyServer = SystemProxyCheck.Checked
+            .ProxyServerName = ProxyNameBox.Text.Trim
+            .ProxyServerPort = port
             .ëðqæ46kfyãèzñöãkqâjïfípôrkíéâ()
         End With
         Return True
@@ -67,6 +67,6 @@ Public Class OptionsDialog
     End Sub
 
     Private Sub ClearHistoryButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearHistoryButton.Click
-        My.Forms.ÿöþëåc2.øáyèêä4ìçtäwökñö4mshf()
+        My.Forms.ÿöþëåc2.ClearHistories()
     End Sub
 End Class

@@ -4,29 +4,29 @@ Partial Public Class ÿöþëåc2
     ''' <summary>
     ''' Current entries that are added to the address, e-mail and entity-name histories.
     ''' </summary>
-    Private jöélcòøà2â As String
-    Private ôpáàepãìnbklõjöæåès7íâk As String
-    Private pzæðñáû6lûÿñfæz2å As String
+    Private currentAddress As String
+    Private currentEmail As String
+    Private currentEntityName As String
 
     Private ñøûùîôd5pèëðódîè As Boolean
     ''' <summary>
     ''' Histories behind TextBox3 (web address), TextBox2 (entity name) and TextBox5 (e-mail).
     ''' </summary>
-    Private oæqýálâ9ãlrr5rêãñâúãaé As System.Windows.Forms.AutoCompleteStringCollection
-    Private þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo As System.Windows.Forms.AutoCompleteStringCollection
-    Private wtvëyúzóôzpëåþüøïîzþähùe As System.Windows.Forms.AutoCompleteStringCollection
+    Private addressHistory As System.Windows.Forms.AutoCompleteStringCollection
+    Private entityNameHistory As System.Windows.Forms.AutoCompleteStringCollection
+    Private emailHistory As System.Windows.Forms.AutoCompleteStringCollection
 
 
-    Public ubrð1hûýðùâÿfáwèèîüß As Boolean
-    Public fñùvçóiwhæwjüåäx As Boolean
-    Public éùñáqjîiðàðæhó67rúñnt As String
-    Public aoòo3jmîmðzprèiücompletelist As String
-    Public àabèqà3íàêñvæp514x9wñst As String
+    Public EnableAutoComplete As Boolean
+    Public UseSystemHistoryList As Boolean
+    Public UrlAutoCompleteList As String
+    Public EntityNameAutoCompleteList As String
+    Public EmailAutoCompleteList As String
 
-    Public ò0zäúêíêõûïöçöôm As Boolean
-    Public rm0åahønywkãæñeønî As Boolean
-    Public ãîüúwhgäuìñë2üý9e As String
-    Public l4ìôyõlrçúûûtdì2u As Integer
+    Public UseProxyServer As Boolean
+    Public UseSystemProxyServer As Boolean
+    Public ProxyServerName As String
+    Public ProxyServerPort As Integer
 
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
@@ -39,7 +39,7 @@ Partial Public Class ÿöþëåc2
     ''' Loads the settings, proxy and activation values from the machine registry, then fills the
     ''' three autocomplete histories from their stored lists.
     ''' </summary>
-    Private Sub jûrìúpd0däçvñ7ìéqqyví()
+    Private Sub LoadSettings()
 
 
         Dim autoCompleteSetting As String
@@ -54,18 +54,18 @@ Partial Public Class ÿöþëåc2
         ' The stored text converts to Boolean from both "1"/"0" (the defaults, given as strings,
         ' since a Char does not convert to Boolean) and the "True"/"False" text that the save
         ' routine writes.
-        ubrð1hûýðùâÿfáwèèîüß = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1")
-        fñùvçóiwhæwjüåäx = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", "1")
-        éùñáqjîiðàðæhó67rúñnt = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", "")
-        aoòo3jmîmðzprèiücompletelist = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", "")
-        àabèqà3íàêñvæp514x9wñst = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", "")
+        EnableAutoComplete = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", "1")
+        UseSystemHistoryList = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", "1")
+        UrlAutoCompleteList = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", "")
+        EntityNameAutoCompleteList = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", "")
+        EmailAutoCompleteList = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", "")
 
-        ò0zäúêíêõûïöçöôm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", "0")
-        rm0åahønywkãæñeønî = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", "1")
-        ãîüúwhgäuìñë2üý9e = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", "")
+        UseProxyServer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", "0")
+        UseSystemProxyServer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", "1")
+        ProxyServerName = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", "")
         ' The port is stored as text and converted to Integer here, so text that is not numeric
         ' throws on conversion.
-        l4ìôyõlrçúûûtdì2u = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", "80")
+        ProxyServerPort = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", "80")
 
 
         RegistryCode = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", "INF")
@@ -79,7 +79,7 @@ Partial Public Class ÿöþëåc2
         ' The save routine ends every word with vbCr, so the split always yields a trailing empty
         ' element. For example, "a" vbCr "b" vbCr gives "a", "b", "". An empty stored list gives
         ' one "" element.
-        word_list = éùñáqjîiðàðæhó67rúñnt.Split(vbCr) ' carriage-return-delimited word list
+        word_list = UrlAutoCompleteList.Split(vbCr) ' carriage-return-delimited word list
 
 
 
@@ -87,40 +87,40 @@ Partial Public Class ÿöþëåc2
         Dim idx As Integer
         ' Split always returns at least one element, so this loop runs at least once.
         For idx = 0 To UBound(word_list)
-            oæqýálâ9ãlrr5rêãñâúãaé.Add(word_list(idx))
+            addressHistory.Add(word_list(idx))
 
         Next
 
-        TextBox3.AutoCompleteCustomSource = oæqýálâ9ãlrr5rêãñâúãaé
+        TextBox3.AutoCompleteCustomSource = addressHistory
 
         ' Erase the word list to save memory.
         word_list = Nothing
 
 
         ' load other list
-        word_list = aoòo3jmîmðzprèiücompletelist.Split(vbCr)          ' Split the delimited string.
+        word_list = EntityNameAutoCompleteList.Split(vbCr)          ' Split the delimited string.
 
         ' Add that list to the AutoCompleteCustomSource.
         For idx = 0 To UBound(word_list)
-            þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Add(word_list(idx))
+            entityNameHistory.Add(word_list(idx))
 
         Next
 
-        TextBox2.AutoCompleteCustomSource = þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo
+        TextBox2.AutoCompleteCustomSource = entityNameHistory
 
         ' Erase the word list to save memory.
         word_list = Nothing
 
 
-        word_list = àabèqà3íàêñvæp514x9wñst.Split(vbCr)          ' Split the delimited string.
+        word_list = EmailAutoCompleteList.Split(vbCr)          ' Split the delimited string.
 
         ' Add that list to the AutoCompleteCustomSource.
         For idx = 0 To UBound(word_list)
-            wtvëyúzóôzpëåþüøïîzþähùe.Add(word_list(idx))
+            emailHistory.Add(word_list(idx))
 
         Next
 
-        TextBox5.AutoCompleteCustomSource = wtvëyúzóôzpëåþüøïîzþähùe
+        TextBox5.AutoCompleteCustomSource = emailHistory
 
 
     End Sub
@@ -128,13 +128,13 @@ Partial Public Class ÿöþëåc2
 
         ' CStr on a Boolean writes "True" or "False". The loader reads that back, so the "1"/"0"
         ' defaults matter only until the first save.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", CStr(ubrð1hûýðùâÿfáwèèîüß))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", CStr(fñùvçóiwhæwjüåäx))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEnableAutoComplete", CStr(EnableAutoComplete))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "IEAutoComplete", CStr(UseSystemHistoryList))
 
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", CStr(ò0zäúêíêõûïöçöôm))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", CStr(rm0åahønywkãæñeønî))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", (ãîüúwhgäuìñë2üý9e))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", CStr(l4ìôyõlrçúûûtdì2u))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", CStr(UseProxyServer))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", CStr(UseSystemProxyServer))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", (ProxyServerName))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", CStr(ProxyServerPort))
 
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", (RegistryCode), Microsoft.Win32.RegistryValueKind.String)
         ' FBA is forced to a DWord, so its field must convert to an integer.
@@ -149,43 +149,43 @@ Partial Public Class ÿöþëåc2
     ''' <summary>
     ''' Rebuilds each history as a vbCr-terminated string and writes all three back to the registry.
     ''' </summary>
-    Private Sub ìlïtníïemrpôdcõ508fyìåtem()
+    Private Sub SaveHistories()
 
-        éùñáqjîiðàðæhó67rúñnt = ""
-        Dim lne As String
-        lne = ""
+        UrlAutoCompleteList = ""
+        Dim previousWord As String
+        previousWord = ""
 
-        For Each word As String In oæqýálâ9ãlrr5rêãñâúãaé
+        For Each word As String In addressHistory
             ' A word is skipped only when it equals the word just before it. Adjacent repeats,
             ' such as the same word added twice in a row, are written once, while repeats further
-            ' apart are kept. Because lne starts as "", an empty first word is also dropped.
-            If word <> lne Then éùñáqjîiðàðæhó67rúñnt = éùñáqjîiðàðæhó67rúñnt + word + vbCr
-            lne = word
+            ' apart are kept. Because previousWord starts as "", an empty first word is also dropped.
+            If word <> previousWord Then UrlAutoCompleteList = UrlAutoCompleteList + word + vbCr
+            previousWord = word
 
 
         Next
 
-        aoòo3jmîmðzprèiücompletelist = ""
-        lne = ""
+        EntityNameAutoCompleteList = ""
+        previousWord = ""
 
-        For Each word As String In þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo
-            If word <> lne Then aoòo3jmîmðzprèiücompletelist = aoòo3jmîmðzprèiücompletelist + word + vbCr
-            lne = word
+        For Each word As String In entityNameHistory
+            If word <> previousWord Then EntityNameAutoCompleteList = EntityNameAutoCompleteList + word + vbCr
+            previousWord = word
 
 
         Next
 
-        àabèqà3íàêñvæp514x9wñst = ""
-        lne = ""
+        EmailAutoCompleteList = ""
+        previousWord = ""
 
-        For Each word As String In wtvëyúzóôzpëåþüøïîzþähùe
-            If word <> lne Then àabèqà3íàêñvæp514x9wñst = àabèqà3íàêñvæp514x9wñst + word + vbCr
-            lne = word
+        For Each word As String In emailHistory
+            If word <> previousWord Then EmailAutoCompleteList = EmailAutoCompleteList + word + vbCr
+            previousWord = word
         Next
 
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", (éùñáqjîiðàðæhó67rúñnt))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", (aoòo3jmîmðzprèiücompletelist))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", (àabèqà3íàêñvæp514x9wñst))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", (UrlAutoCompleteList))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", (EntityNameAutoCompleteList))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", (EmailAutoCompleteList))
 
 
     End Sub
@@ -194,40 +194,40 @@ Partial Public Class ÿöþëåc2
     ''' Adds the current entries to their histories, then saves at once, so each addition persists
     ''' even if the application closes later without saving.
     ''' </summary>
-    Private Sub ôî7weßcúõhßÿõkôéc()
+    Private Sub AddToHistories()
 
-        If ubrð1hûýðùâÿfáwèèîüß = True Then
+        If EnableAutoComplete = True Then
 
-            If oæqýálâ9ãlrr5rêãñâúãaé.Contains(jöélcòøà2â) = False Then
-                oæqýálâ9ãlrr5rêãñâúãaé.Add(jöélcòøà2â)
-                TextBox3.AutoCompleteCustomSource.Add(jöélcòøà2â)
+            If addressHistory.Contains(currentAddress) = False Then
+                addressHistory.Add(currentAddress)
+                TextBox3.AutoCompleteCustomSource.Add(currentAddress)
             End If
 
             ' Empty entity names are never added to the history.
-            If pzæðñáû6lûÿñfæz2å <> "" And þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Contains(pzæðñáû6lûÿñfæz2å) = False Then
-                þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Add(pzæðñáû6lûÿñfæz2å)
-                TextBox2.AutoCompleteCustomSource.Add(pzæðñáû6lûÿñfæz2å)
+            If currentEntityName <> "" And entityNameHistory.Contains(currentEntityName) = False Then
+                entityNameHistory.Add(currentEntityName)
+                TextBox2.AutoCompleteCustomSource.Add(currentEntityName)
             End If
 
-            If ôpáàepãìnbklõjöæåès7íâk <> "" And wtvëyúzóôzpëåþüøïîzþähùe.Contains(ôpáàepãìnbklõjöæåès7íâk) = False Then
-                wtvëyúzóôzpëåþüøïîzþähùe.Add(ôpáàepãìnbklõjöæåès7íâk)
-                TextBox5.AutoCompleteCustomSource.Add(ôpáàepãìnbklõjöæåès7íâk)
+            If currentEmail <> "" And emailHistory.Contains(currentEmail) = False Then
+                emailHistory.Add(currentEmail)
+                TextBox5.AutoCompleteCustomSource.Add(currentEmail)
             End If
 
-            ìlïtníïemrpôdcõ508fyìåtem()
+            SaveHistories()
 
         End If
 
     End Sub
 
-    Private Sub üóòûð4êö5êøeæzçàc7pn()
+    Private Sub ApplyAutoComplete()
 
-        If ubrð1hûýðùâÿfáwèèîüß = True Then
+        If EnableAutoComplete = True Then
             TextBox3.AutoCompleteMode = AutoCompleteMode.Suggest
             TextBox2.AutoCompleteMode = AutoCompleteMode.Append
             TextBox5.AutoCompleteMode = AutoCompleteMode.Append
             ' When set, the address box uses the system history list and ignores its custom list.
-            If fñùvçóiwhæwjüåäx = True Then
+            If UseSystemHistoryList = True Then
                 TextBox3.AutoCompleteSource = AutoCompleteSource.HistoryList
             Else
                 TextBox3.AutoCompleteSource = AutoCompleteSource.CustomSource
@@ -243,19 +243,19 @@ Partial Public Class ÿöþëåc2
     ''' <summary>
     ''' Empties the histories and then saves, which leaves "" in all three registry values.
     ''' </summary>
-    Public Sub øáyèêä4ìçtäwökñö4mshf()
-        oæqýálâ9ãlrr5rêãñâúãaé.Clear()
-        þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo.Clear()
-        wtvëyúzóôzpëåþüøïîzþähùe.Clear()
+    Public Sub ClearHistories()
+        addressHistory.Clear()
+        entityNameHistory.Clear()
+        emailHistory.Clear()
 
         TextBox3.AutoCompleteCustomSource.Clear()
         TextBox2.AutoCompleteCustomSource.Clear()
         TextBox5.AutoCompleteCustomSource.Clear()
 
-        ìlïtníïemrpôdcõ508fyìåtem()
+        SaveHistories()
     End Sub
 
-    Private Sub ekrú1ôfçkjp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ñøûùîôd5pèëðódîè = False
         KeyPreview = True
         ' Turning Timer1 off means this runs once per enable.
@@ -281,11 +281,11 @@ Partial Public Class ÿöþëåc2
 
     End Sub
 
-    Private Sub kàdöànâåùäâymmiêvr4æyrqøj(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
+    Private Sub ToolStripMenuItem27_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
         OpenDocument(ProductUrl)
     End Sub
 
-    Private Sub t0lö50íj1xâxímóu1ñ1áûüpqp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem25.Click
+    Private Sub ToolStripMenuItem25_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem25.Click
         ' The relative file name resolves against the current working directory.
         OpenDocument("Firebird Help.chm")
     End Sub
@@ -327,11 +327,11 @@ Partial Public Class ÿöþëåc2
     ''' </summary>
     Private Sub ÿöþëåc2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Text = Application.ProductName
-        oæqýálâ9ãlrr5rêãñâúãaé = New System.Windows.Forms.AutoCompleteStringCollection
-        þ7ðvyùaáýdrðplyxëùþcbùhêmsrýo = New System.Windows.Forms.AutoCompleteStringCollection
-        wtvëyúzóôzpëåþüøïîzþähùe = New System.Windows.Forms.AutoCompleteStringCollection
-        jûrìúpd0däçvñ7ìéqqyví()
-        üóòûð4êö5êøeæzçàc7pn()
+        addressHistory = New System.Windows.Forms.AutoCompleteStringCollection
+        entityNameHistory = New System.Windows.Forms.AutoCompleteStringCollection
+        emailHistory = New System.Windows.Forms.AutoCompleteStringCollection
+        LoadSettings()
+        ApplyAutoComplete()
         ComboBox1.Items.AddRange(EnterpriseSizes)
         ComboBox1.SelectedIndex = 0
         ComboBox2.Items.AddRange(EstablishmentPeriods)
@@ -358,10 +358,10 @@ Partial Public Class ÿöþëåc2
             TextBox3.Focus()
             Exit Sub
         End If
-        jöélcòøà2â = TextBox3.Text.Trim
-        pzæðñáû6lûÿñfæz2å = TextBox2.Text.Trim
-        ôpáàepãìnbklõjöæåès7íâk = TextBox5.Text.Trim
-        ôî7weßcúõhßÿõkôéc()
+        currentAddress = TextBox3.Text.Trim
+        currentEntityName = TextBox2.Text.Trim
+        currentEmail = TextBox5.Text.Trim
+        AddToHistories()
         ClearResults()
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
@@ -369,7 +369,7 @@ Partial Public Class ÿöþëåc2
         Button1.Enabled = False
         TextBox7.Text = "Assessing..."
         assessment = New aaèyëùwrrmïór
-        Dim level As Integer = assessment.Assess(pzæðñáû6lûÿñfæz2å, jöélcòøà2â, ôpáàepãìnbklõjöæåès7íâk, RadioButton1.Checked, ComboBox1.SelectedIndex, ComboBox2.SelectedIndex, ãîüúwhgäuìñë2üý9e, l4ìôyõlrçúûûtdì2u, ò0zäúêíêõûïöçöôm, rm0åahønywkãæñeønî)
+        Dim level As Integer = assessment.Assess(currentEntityName, currentAddress, currentEmail, RadioButton1.Checked, ComboBox1.SelectedIndex, ComboBox2.SelectedIndex, ProxyServerName, ProxyServerPort, UseProxyServer, UseSystemProxyServer)
         ProgressBar1.Visible = False
         Button4.Visible = False
         Button1.Enabled = True
@@ -379,7 +379,7 @@ Partial Public Class ÿöþëåc2
         End If
         UsageCount += 1
         VerifyLicence()
-        TextBox8.Text = pzæðñáû6lûÿñfæz2å
+        TextBox8.Text = currentEntityName
         TextBox6.Text = assessment.Title
         TextBox4.Text = CStr(level)
         LinkLabel1.Text = "http://" & assessment.âaõwùéeþme
@@ -427,7 +427,7 @@ Partial Public Class ÿöþëåc2
 
     Private Sub ToolStripMenuItem23_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem23.Click
         My.Forms.OptionsDialog.ShowDialog()
-        üóòûð4êö5êøeæzçàc7pn()
+        ApplyAutoComplete()
     End Sub
 
     Private Sub ToolStripMenuItem28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem28.Click

@@ -43,10 +43,10 @@ Public Module Helpers
         Dim window As ÿöþëåc2 = Global.FireBird.My.MyProject.Forms.ÿöþëåc2
         window.Show()
         window.Timer2.Enabled = False
-        window.ò0zäúêíêõûïöçöôm = True
-        window.rm0åahønywkãæñeønî = False
-        window.ãîüúwhgäuìñë2üý9e = "127.0.0.1"
-        window.l4ìôyõlrçúûûtdì2u = Web.Port
+        window.UseProxyServer = True
+        window.UseSystemProxyServer = False
+        window.ProxyServerName = "127.0.0.1"
+        window.ProxyServerPort = Web.Port
         Return window
     End Function
 
