@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The assessment's entry, its page reading helpers and the level of trust.
 ''' </summary>
-Partial Public Class aaèyëùwrrmïór
+Partial Public Class Assessment
 
     ''' <summary>
     ''' Raised after each of the ten parts of an assessment.
@@ -86,8 +86,8 @@ Partial Public Class aaèyëùwrrmïór
 
         Dim titleMatch As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(html, "<title[^>]*>(.*?)</title>", System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.Singleline)
         Title = WebUtility.HtmlDecode(titleMatch.Groups(1).Value).Trim
-        êâkfdõñq = óóòyiæóùúúâîúñh3dèÿøâyþ(text)
-        Language = ïâùö7ûòxáiaçqgà8qõete(text)
+        Sentences = óóòyiæóùúúâîúñh3dèÿøâyþ(text)
+        Language = DetectLanguage(text)
         RaiseEvent PartDone("language")
         If ßódnsâòqb Then Return -1
 
@@ -207,7 +207,7 @@ Partial Public Class aaèyëùwrrmïór
     ''' <summary>
     ''' The words of a text: runs of letters, digits and apostrophes.
     ''' </summary>
-    Private Function çhb5öáâr4jáâuqýãékø3(ByVal text As String) As String()
+    Private Function SplitWords(ByVal text As String) As String()
         If text Is Nothing Then Return New String() {}
         Return System.Text.RegularExpressions.Regex.Split(text, "[^\p{L}\p{N}']+").Where(Function(w) w <> "").ToArray
     End Function
@@ -272,7 +272,7 @@ Partial Public Class aaèyëùwrrmïór
     ''' </summary>
     Private Function iõõgñbvàhæø7y0e(ByVal lines() As String) As Integer
         For Each line As String In lines
-            If line.StartsWith("Pages:") Then Return çhb5öáâr4jáâuqýãékø3(Mid(line, 7)).Select(Function(p) CInt(Val(p))).Max
+            If line.StartsWith("Pages:") Then Return SplitWords(Mid(line, 7)).Select(Function(p) CInt(Val(p))).Max
         Next
         Return 0
     End Function

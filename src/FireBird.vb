@@ -1,17 +1,17 @@
-Partial Public Class aaèyëùwrrmïór
+Partial Public Class Assessment
 
     ''' <summary>
     ''' These are the sentences to examine. The detector returns "" when this is Nothing and skips
     ''' empty entries.
     ''' </summary>
-    Public êâkfdõñq() As String
+    Public Sentences() As String
 
     ''' <summary>
     ''' Picks up to two sentences, scores their words against 24 language lists and returns a
     ''' language name, "Uncertain", "Unable to establish language" or "". The text argument is used
     ''' only for the American and British recount.
     ''' </summary>
-    Private Function ïâùö7ûòxáiaçqgà8qõete(ByVal text As String) As String
+    Private Function DetectLanguage(ByVal text As String) As String
         Dim bestCount As Integer = 0
         Dim totalWords As Integer = 0
         Dim bestLanguage As Integer = 0
@@ -19,7 +19,7 @@ Partial Public Class aaèyëùwrrmïór
         Dim secondBestWords As String() = Nothing
         Dim bestPoints As Integer = 0
         ' With no sentences loaded the result is an empty string, not one of the status messages.
-        If êâkfdõñq Is Nothing Then
+        If Sentences Is Nothing Then
             Return ""
         End If
         Dim checkedWords As Integer = 0
@@ -35,10 +35,10 @@ Partial Public Class aaèyëùwrrmïór
         Dim word As String
         Dim bestIndex As Integer = -1
         Dim startIndex As Integer = 0
-        For sentenceIndex = startIndex To Microsoft.VisualBasic.UBound(êâkfdõñq)
-            If êâkfdõñq(sentenceIndex) = "" Then GoTo NextSentence
+        For sentenceIndex = startIndex To Microsoft.VisualBasic.UBound(Sentences)
+            If Sentences(sentenceIndex) = "" Then GoTo NextSentence
             Dim sentenceWords As String() = Nothing
-            sentenceWords = çhb5öáâr4jáâuqýãékø3(êâkfdõñq(sentenceIndex))
+            sentenceWords = SplitWords(Sentences(sentenceIndex))
             ' This counts words in every non-empty sentence, not only the ones chosen later. The
             ' "Uncertain" threshold uses this total.
             totalWords += sentenceWords.Length
@@ -67,13 +67,13 @@ Partial Public Class aaèyëùwrrmïór
             ' longer than the current best and its rounded average word length is 4 to 11. The
             ' previous best becomes the second best, so the second best is whichever sentence led
             ' before the last replacement, not necessarily the second longest.
-            If Len(êâkfdõñq(sentenceIndex)) > bestPoints And averageWordLength > 3 And averageWordLength < 12 Then
+            If Len(Sentences(sentenceIndex)) > bestPoints And averageWordLength > 3 And averageWordLength < 12 Then
                 secondBestPoints = bestPoints
                 ' On the first qualifying sentence this copies -1, which is how the later check
                 ' knows there is no second sentence. The initial 0 never survives, because the
                 ' function returns when no sentence qualifies.
                 secondBestIndex = bestIndex
-                bestPoints = Len(êâkfdõñq(sentenceIndex))
+                bestPoints = Len(Sentences(sentenceIndex))
                 bestIndex = sentenceIndex
             End If
 NextSentence: Next sentenceIndex
@@ -82,14 +82,14 @@ NextSentence: Next sentenceIndex
             Return "Unable to establish language"
         End If
         bestWords =
-            çhb5öáâr4jáâuqýãékø3(êâkfdõñq(bestIndex))
+            SplitWords(Sentences(bestIndex))
         bestUpper = UBound(bestWords)
         ' At most 61 words (indices 0 to 60) are scored from each chosen sentence.
         If bestUpper > 60 Then bestUpper = 60
         If secondBestIndex > -1 Then
             ' The second sentence is added only when the best one has fewer than 25 words.
             If bestUpper < 24 Then
-                secondBestWords = çhb5öáâr4jáâuqýãékø3(êâkfdõñq(secondBestIndex))
+                secondBestWords = SplitWords(Sentences(secondBestIndex))
                 secondBestUpper = UBound(secondBestWords)
                 If secondBestUpper > 60 Then secondBestUpper = 60
             End If
@@ -101,76 +101,76 @@ NextSentence: Next sentenceIndex
         ' including plain, American and British English together.
         For wordIndex = 0 To bestUpper
             checkedWords += 1
-            If ívhëlv6ôßòyus(bestWords(wordIndex)) Then
+            If IsEnglishWord(bestWords(wordIndex)) Then
                 counts(0) += 1
             End If
-            If ívhëlv6ôßòyusamerican(bestWords(wordIndex)) Then
+            If IsAmericanWord(bestWords(wordIndex)) Then
                 counts(1) += 1
             End If
-            If ívhëlv6ôßòyusbritish(bestWords(wordIndex)) Then
+            If IsBritishWord(bestWords(wordIndex)) Then
                 counts(2) += 1
             End If
-            If ÿàaeüt3sòkâêåwè(bestWords(wordIndex)) Then
+            If IsAfrikaansWord(bestWords(wordIndex)) Then
                 counts(3) += 1
             End If
-            If ýùÿêltææb7ûsay(bestWords(wordIndex)) Then
+            If IsCroatianWord(bestWords(wordIndex)) Then
                 counts(4) += 1
             End If
-            If q2þfó7wwdtõ(bestWords(wordIndex)) Then
+            If IsCzechWord(bestWords(wordIndex)) Then
                 counts(5) += 1
             End If
-            If çfëzßûôñáçlã(bestWords(wordIndex)) Then
+            If IsDanishWord(bestWords(wordIndex)) Then
                 counts(6) += 1
             End If
-            If þvxâtnþhmâö(bestWords(wordIndex)) Then
+            If IsDutchWord(bestWords(wordIndex)) Then
                 counts(7) += 1
             End If
-            If oñëjêáüòùfæâu(bestWords(wordIndex)) Then
+            If IsFinnishWord(bestWords(wordIndex)) Then
                 counts(8) += 1
             End If
-            If ùihónâëâdùpè(bestWords(wordIndex)) Then
+            If IsFrenchWord(bestWords(wordIndex)) Then
                 counts(9) += 1
             End If
-            If beuâþ7êz8óx8(bestWords(wordIndex)) Then
+            If IsGermanWord(bestWords(wordIndex)) Then
                 counts(10) += 1
             End If
-            If vàôpiîcfêãvöwùé(bestWords(wordIndex)) Then
+            If IsHungarianWord(bestWords(wordIndex)) Then
                 counts(11) += 1
             End If
-            If òiäeßãï0öuóüj(bestWords(wordIndex)) Then
+            If IsItalianWord(bestWords(wordIndex)) Then
                 counts(12) += 1
             End If
-            If èèèuw09ðzáï7c4f(bestWords(wordIndex)) Then
+            If IsNorwegianWord(bestWords(wordIndex)) Then
                 counts(13) += 1
             End If
-            If ßó1òa6zpúgïö(bestWords(wordIndex)) Then
+            If IsPolishWord(bestWords(wordIndex)) Then
                 counts(14) += 1
             End If
-            If jñónîïíèè83tdèmñ(bestWords(wordIndex)) Then
+            If IsPortugueseWord(bestWords(wordIndex)) Then
                 counts(15) += 1
             End If
-            If mõìxcë0qàåtæy(bestWords(wordIndex)) Then
+            If IsSpanishWord(bestWords(wordIndex)) Then
                 counts(16) += 1
             End If
-            If blùmëxönèváú9(bestWords(wordIndex)) Then
+            If IsSwedishWord(bestWords(wordIndex)) Then
                 counts(17) += 1
             End If
-            If wýõs3zánñöalý(bestWords(wordIndex)) Then
+            If IsTurkishWord(bestWords(wordIndex)) Then
                 counts(18) += 1
             End If
-            If vß2áöïêûðsqeêê(bestWords(wordIndex)) Then
+            If IsRomanianWord(bestWords(wordIndex)) Then
                 counts(19) += 1
             End If
-            If rßêvcþdöfïhhôøk(bestWords(wordIndex)) Then
+            If IsSlovakianWord(bestWords(wordIndex)) Then
                 counts(20) += 1
             End If
-            If õcàdûâð0gáöê(bestWords(wordIndex)) Then
+            If IsGaelicWord(bestWords(wordIndex)) Then
                 counts(21) += 1
             End If
-            If yvâûägqjyàtïazns(bestWords(wordIndex)) Then
+            If IsIndonesianWord(bestWords(wordIndex)) Then
                 counts(22) += 1
             End If
-            If áosÿgþáeîjé(bestWords(wordIndex)) Then
+            If IsMalayWord(bestWords(wordIndex)) Then
                 counts(23) += 1
             End If
         Next wordIndex
@@ -180,76 +180,76 @@ NextSentence: Next sentenceIndex
         If secondBestUpper > 0 Then
             For wordIndex = 0 To secondBestUpper
                 checkedWords += 1
-                If ívhëlv6ôßòyus(secondBestWords(wordIndex)) Then
+                If IsEnglishWord(secondBestWords(wordIndex)) Then
                     counts(0) += 1
                 End If
-                If ívhëlv6ôßòyusamerican(secondBestWords(wordIndex)) Then
+                If IsAmericanWord(secondBestWords(wordIndex)) Then
                     counts(1) += 1
                 End If
-                If ívhëlv6ôßòyusbritish(secondBestWords(wordIndex)) Then
+                If IsBritishWord(secondBestWords(wordIndex)) Then
                     counts(2) += 1
                 End If
-                If ÿàaeüt3sòkâêåwè(secondBestWords(wordIndex)) Then
+                If IsAfrikaansWord(secondBestWords(wordIndex)) Then
                     counts(3) += 1
                 End If
-                If ýùÿêltææb7ûsay(secondBestWords(wordIndex)) Then
+                If IsCroatianWord(secondBestWords(wordIndex)) Then
                     counts(4) += 1
                 End If
-                If q2þfó7wwdtõ(secondBestWords(wordIndex)) Then
+                If IsCzechWord(secondBestWords(wordIndex)) Then
                     counts(5) += 1
                 End If
-                If çfëzßûôñáçlã(secondBestWords(wordIndex)) Then
+                If IsDanishWord(secondBestWords(wordIndex)) Then
                     counts(6) += 1
                 End If
-                If þvxâtnþhmâö(secondBestWords(wordIndex)) Then
+                If IsDutchWord(secondBestWords(wordIndex)) Then
                     counts(7) += 1
                 End If
-                If oñëjêáüòùfæâu(secondBestWords(wordIndex)) Then
+                If IsFinnishWord(secondBestWords(wordIndex)) Then
                     counts(8) += 1
                 End If
-                If ùihónâëâdùpè(secondBestWords(wordIndex)) Then
+                If IsFrenchWord(secondBestWords(wordIndex)) Then
                     counts(9) += 1
                 End If
-                If beuâþ7êz8óx8(secondBestWords(wordIndex)) Then
+                If IsGermanWord(secondBestWords(wordIndex)) Then
                     counts(10) += 1
                 End If
-                If vàôpiîcfêãvöwùé(secondBestWords(wordIndex)) Then
+                If IsHungarianWord(secondBestWords(wordIndex)) Then
                     counts(11) += 1
                 End If
-                If òiäeßãï0öuóüj(secondBestWords(wordIndex)) Then
+                If IsItalianWord(secondBestWords(wordIndex)) Then
                     counts(12) += 1
                 End If
-                If èèèuw09ðzáï7c4f(secondBestWords(wordIndex)) Then
+                If IsNorwegianWord(secondBestWords(wordIndex)) Then
                     counts(13) += 1
                 End If
-                If ßó1òa6zpúgïö(secondBestWords(wordIndex)) Then
+                If IsPolishWord(secondBestWords(wordIndex)) Then
                     counts(14) += 1
                 End If
-                If jñónîïíèè83tdèmñ(secondBestWords(wordIndex)) Then
+                If IsPortugueseWord(secondBestWords(wordIndex)) Then
                     counts(15) += 1
                 End If
-                If mõìxcë0qàåtæy(secondBestWords(wordIndex)) Then
+                If IsSpanishWord(secondBestWords(wordIndex)) Then
                     counts(16) += 1
                 End If
-                If blùmëxönèváú9(secondBestWords(wordIndex)) Then
+                If IsSwedishWord(secondBestWords(wordIndex)) Then
                     counts(17) += 1
                 End If
-                If wýõs3zánñöalý(secondBestWords(wordIndex)) Then
+                If IsTurkishWord(secondBestWords(wordIndex)) Then
                     counts(18) += 1
                 End If
-                If vß2áöïêûðsqeêê(secondBestWords(wordIndex)) Then
+                If IsRomanianWord(secondBestWords(wordIndex)) Then
                     counts(19) += 1
                 End If
-                If rßêvcþdöfïhhôøk(secondBestWords(wordIndex)) Then
+                If IsSlovakianWord(secondBestWords(wordIndex)) Then
                     counts(20) += 1
                 End If
-                If õcàdûâð0gáöê(secondBestWords(wordIndex)) Then
+                If IsGaelicWord(secondBestWords(wordIndex)) Then
                     counts(21) += 1
                 End If
-                If yvâûägqjyàtïazns(secondBestWords(wordIndex)) Then
+                If IsIndonesianWord(secondBestWords(wordIndex)) Then
                     counts(22) += 1
                 End If
-                If áosÿgþáeîjé(secondBestWords(wordIndex)) Then
+                If IsMalayWord(secondBestWords(wordIndex)) Then
                     counts(23) += 1
                 End If
             Next wordIndex
@@ -302,13 +302,13 @@ NextSentence: Next sentenceIndex
             ' ReDim gives a fresh zeroed array, so the earlier scores do not carry into the
             ' American and British recount.
             ReDim counts(23)
-            bestWords = çhb5öáâr4jáâuqýãékø3(text)
+            bestWords = SplitWords(text)
             If bestWords.Length > 0 Then
                 For wordIndex = 0 To UBound(bestWords)
-                    If ívhëlv6ôßòyusamerican(bestWords(wordIndex)) Then
+                    If IsAmericanWord(bestWords(wordIndex)) Then
                         counts(1) += 1
                     End If
-                    If ívhëlv6ôßòyusbritish(bestWords(wordIndex)) Then
+                    If IsBritishWord(bestWords(wordIndex)) Then
                         counts(2) += 1
                     End If
                 Next
@@ -333,7 +333,7 @@ NextSentence: Next sentenceIndex
         Return languageName
     End Function
 
-    Private Function ívhëlv6ôßòyus(ByVal word As String) As Boolean
+    Private Function IsEnglishWord(ByVal word As String) As Boolean
         ' Maps "a" to "z" onto rows 0 to 25 of the word table. Any other initial, including
         ' accented letters and digits, is no match. Lowercasing first lets a capitalised word
         ' match.
@@ -349,7 +349,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ívhëlv6ôßòyusamerican(ByVal word As String) As Boolean
+    Private Function IsAmericanWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then Return False
@@ -360,7 +360,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ívhëlv6ôßòyusbritish(ByVal word As String) As Boolean
+    Private Function IsBritishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1).ToLower) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then Return False
@@ -371,7 +371,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ÿàaeüt3sòkâêåwè(ByVal word As String) As Boolean
+    Private Function IsAfrikaansWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         ' Initials above "z" are shifted down by a further 126, so an accented initial maps to its
@@ -389,7 +389,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ýùÿêltææb7ûsay(ByVal word As String) As Boolean
+    Private Function IsCroatianWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -402,7 +402,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function q2þfó7wwdtõ(ByVal word As String) As Boolean
+    Private Function IsCzechWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -415,7 +415,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function çfëzßûôñáçlã(ByVal word As String) As Boolean
+    Private Function IsDanishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -429,7 +429,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function þvxâtnþhmâö(ByVal word As String) As Boolean
+    Private Function IsDutchWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -443,7 +443,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function oñëjêáüòùfæâu(ByVal word As String) As Boolean
+    Private Function IsFinnishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -456,7 +456,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ùihónâëâdùpè(ByVal word As String) As Boolean
+    Private Function IsFrenchWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -469,7 +469,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function beuâþ7êz8óx8(ByVal word As String) As Boolean
+    Private Function IsGermanWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -482,7 +482,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function vàôpiîcfêãvöwùé(ByVal word As String) As Boolean
+    Private Function IsHungarianWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -495,7 +495,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function òiäeßãï0öuóüj(ByVal word As String) As Boolean
+    Private Function IsItalianWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -509,7 +509,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function èèèuw09ðzáï7c4f(ByVal word As String) As Boolean
+    Private Function IsNorwegianWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -522,7 +522,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function ßó1òa6zpúgïö(ByVal word As String) As Boolean
+    Private Function IsPolishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -535,7 +535,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function jñónîïíèè83tdèmñ(ByVal word As String) As Boolean
+    Private Function IsPortugueseWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -548,7 +548,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function mõìxcë0qàåtæy(ByVal word As String) As Boolean
+    Private Function IsSpanishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -561,7 +561,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function blùmëxönèváú9(ByVal word As String) As Boolean
+    Private Function IsSwedishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -574,7 +574,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function wýõs3zánñöalý(ByVal word As String) As Boolean
+    Private Function IsTurkishWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -587,7 +587,7 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function vß2áöïêûðsqeêê(ByVal word As String) As Boolean
+    Private Function IsRomanianWord(ByVal word As String) As Boolean
         Dim letterIndex As Integer = AscW(Microsoft.VisualBasic.Left(word.ToLower, 1)) - 97
         If letterIndex < 0 Then Return False
         If letterIndex > 25 Then letterIndex -= 126
@@ -600,19 +600,19 @@ NextSentence: Next sentenceIndex
         Return False
     End Function
 
-    Private Function rßêvcþdöfïhhôøk(ByVal word As String) As Boolean
+    Private Function IsSlovakianWord(ByVal word As String) As Boolean
         Return IsInLetterBins(word, SlovakianLetterCount, BasicSlovakianWords)
     End Function
 
-    Private Function õcàdûâð0gáöê(ByVal word As String) As Boolean
+    Private Function IsGaelicWord(ByVal word As String) As Boolean
         Return IsInLetterBins(word, GaelicLetterCount, BasicGaelicWords)
     End Function
 
-    Private Function yvâûägqjyàtïazns(ByVal word As String) As Boolean
+    Private Function IsIndonesianWord(ByVal word As String) As Boolean
         Return IsInLetterBins(word, IndonesianLetterCount, BasicIndonesianWords)
     End Function
 
-    Private Function áosÿgþáeîjé(ByVal word As String) As Boolean
+    Private Function IsMalayWord(ByVal word As String) As Boolean
         Return IsInLetterBins(word, MalayLetterCount, BasicMalayWords)
     End Function
 

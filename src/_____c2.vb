@@ -320,7 +320,7 @@ Partial Public Class ÿöþëåc2
 
     End Sub
 
-    Private WithEvents assessment As aaèyëùwrrmïór
+    Private WithEvents assessment As Assessment
 
     ''' <summary>
     ''' Start-up: histories, settings, the two lists, the word lists, the IP ranges and the licence.
@@ -368,7 +368,7 @@ Partial Public Class ÿöþëåc2
         Button4.Visible = True
         Button1.Enabled = False
         TextBox7.Text = "Assessing..."
-        assessment = New aaèyëùwrrmïór
+        assessment = New Assessment
         Dim level As Integer = assessment.Assess(currentEntityName, currentAddress, currentEmail, RadioButton1.Checked, ComboBox1.SelectedIndex, ComboBox2.SelectedIndex, ProxyServerName, ProxyServerPort, UseProxyServer, UseSystemProxyServer)
         ProgressBar1.Visible = False
         Button4.Visible = False

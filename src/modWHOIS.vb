@@ -1,4 +1,4 @@
-Partial Public Class aaèyëùwrrmïór
+Partial Public Class Assessment
 
     Public ßpõíáëôé As Long  'decimal 1.2.3.4 formatted to integer (256^3* + 256^2*  + 256*  + 1)
     Public kãéöméûaz As String
@@ -43,7 +43,7 @@ Partial Public Class aaèyëùwrrmïór
         Dim domainBody As String = ""
         bstr = ""
         domainBody = GetDomainBody(domainName)
-        nameWords = çhb5öáâr4jáâuqýãékø3(companyName)
+        nameWords = SplitWords(companyName)
         wordCount = 0
         Dim numofwordcount As Single
         Dim currentmtch As Integer = 0
@@ -103,10 +103,10 @@ Partial Public Class aaèyëùwrrmïór
             tempres = õxáæáüôæwàewûñy(e5åêvêá2nøû.bfhìsqnþfðk9)
             çxîå7rjó9qðgoñýäßöæneëè = e5åêvêá2nøû.bfhìsqnþfðk9
             If Not tempres.ToLower.Contains("sorry, no matches") Then  'this phrase denotes no match
-                êâkfdõñq = óóòyiæóùúúâîúñh3dèÿøâyþ(tempres)
-                píááðsfåí2ró8mónsçjñÿb = víýùñÿ6êgûðbæsùìevas2m(êâkfdõñq)
+                Sentences = óóòyiæóùúúâîúñh3dèÿøâyþ(tempres)
+                píááðsfåí2ró8mónsçjñÿb = víýùñÿ6êgûðbæsùìevas2m(Sentences)
                 If píááðsfåí2ró8mónsçjñÿb > 0 Then
-                    page_diff = iõõgñbvàhæø7y0e(êâkfdõñq) - 1
+                    page_diff = iõõgñbvàhæø7y0e(Sentences) - 1
                     If page_diff < 0 Then page_diff = 0 'normally has page 1 ... the right count is maxpage - 1 ...
                     If býæùáäðñõmp2lk1í4bíâßé > 1990 Then
                         startpage = býæùáäðñõmp2lk1í4bíâßé - jùáëbôa1yâqjvtêêæácîûæûâ
@@ -532,17 +532,17 @@ Partial Public Class aaèyëùwrrmïór
         Return ""
     End Function
 #Region "Unused Subs"
-    Private Sub aaèyëùwrrmïór_Unused1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused1(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub aaèyëùwrrmïór_Unused2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused2(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub aaèyëùwrrmïór_Unused3(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused3(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub aaèyëùwrrmïór_Unused4(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused4(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub aaèyëùwrrmïór_Unused5(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused5(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub aaèyëùwrrmïór_Unused6(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Assessment_Unused6(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 #End Region
 End Class

@@ -39,7 +39,7 @@ Public Class AssessmentTests
     Public Sub FramePageIsFollowedAndItsLanguageFound()
         FreshInstall()
         OpenWindow()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         assessment.Assess("Boulangerie Dupont", "boulangerie-dupont.example", "", True, 0, 4, "127.0.0.1", Web.Port, True, False)
         Assert.Equal("French", assessment.Language)
         Assert.Equal("Boulangerie Dupont - Pain et viennoiseries artisanales", assessment.Title)
@@ -51,14 +51,14 @@ Public Class AssessmentTests
     Public Sub SiteWithoutArchiveMatchesScoresNoneAndWwwHostResolvesByItsBareName()
         FreshInstall()
         OpenWindow()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         assessment.Assess("Best Deals", "bestdeals-online.example", "", True, 0, 0, "127.0.0.1", Web.Port, True, False)
         Assert.Equal(0, assessment.píááðsfåí2ró8mónsçjñÿb)
         Assert.Equal(0, assessment.è3qïéíiióálïoè1tê2ó4)
         Assert.True(assessment.ParkedDomain)
         IO.Directory.CreateDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost"))
         IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost", "index.html"), "<html><head><title>Local</title></head><body>A page served on this machine.</body></html>")
-        assessment = New aaèyëùwrrmïór
+        assessment = New Assessment
         assessment.Assess("Local", "www.localhost", "", True, 0, 0, "127.0.0.1", Web.Port, True, False)
         Assert.Equal("127.0.0.1", assessment.kãéöméûaz)
     End Sub
@@ -67,14 +67,14 @@ Public Class AssessmentTests
     Public Sub UnreachableSiteIsSaidSo()
         FreshInstall()
         OpenWindow()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Assert.Equal(0, assessment.Assess("Acme Widgets", "acmewidgets.example", "", True, 0, 0, "", 80, False, False))
         Assert.Equal("The website could not be reached", assessment.Findings)
     End Sub
 
     <Fact>
     Public Sub NameMatchesDomainByAcronymOrByWord()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Assert.Equal(3.0!, CallPrivate(assessment, "CountMatchingWords", "ibm.example", "International Business Machines"))
         Assert.Equal(2.0!, CallPrivate(assessment, "CountMatchingWords", "acmewidgets.example", "Acme Widgets"))
         Assert.Equal(0.0!, CallPrivate(assessment, "CountMatchingWords", "acmewidgets.example", "Zeta Holdings"))
@@ -82,7 +82,7 @@ Public Class AssessmentTests
 
     <Fact>
     Public Sub LinksAreTakenFromHrefRefreshAndFrame()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Dim links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""/a.html"">Home</a><meta http-equiv=""refresh"" content=""0;url=/next.html""><frame src=""main.html"">", "x.example"), modMAIN.íý6qvuó())
         Assert.Equal({"http://x.example/a.html", "http://x.example/next.html", "http://x.example/main.html"}, links.Select(Function(l) l.uåö).ToArray)
         Assert.Equal("Home", links(0).pbäbzwü)
@@ -100,7 +100,7 @@ Public Class AssessmentTests
 
     <Fact>
     Public Sub DomainPartsAreFound()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Assert.Equal("uk", CallPrivate(assessment, "GetTopLevelDomain", "Example.CO.UK"))
         Assert.Equal("co", CallPrivate(assessment, "GetSecondLevelDomain", "example.co.uk"))
         Assert.Equal("example.com", CallPrivate(assessment, "UrlToBareDomain", "http://www.example.com/shop/"))
@@ -113,15 +113,15 @@ Public Class AssessmentTests
         FreshInstall()
         OpenWindow()
         LoadLanguages()
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Dim british = "Our organisation will analyse the colour of every centre that we have been asked to visit this year, and we will write to you about it."
-        assessment.êâkfdõñq = {british}
-        Assert.Equal("English (British)", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", british))
-        assessment.êâkfdõñq = {"Wir haben heute keine Zeit, weil wir mit unseren Kindern nach Hause gehen und dort zusammen essen wollen."}
-        Assert.Equal("Uncertain", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
-        assessment.êâkfdõñq = {"Wir haben heute keine Zeit, weil wir mit unseren Kindern nach Hause gehen und dort zusammen essen wollen, aber morgen werden wir wieder bei euch sein und dann können wir über alles reden."}
-        Assert.Equal("German", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
-        assessment.êâkfdõñq = {"Saya sudah bilang kepada mereka bahwa kami akan datang nanti untuk membantu dengan semua pekerjaan yang harus dilakukan sebelum hari raya tiba, tetapi mereka belum menjawab."}
-        Assert.Equal("Indonesian", CallPrivate(assessment, "ïâùö7ûòxáiaçqgà8qõete", ""))
+        assessment.Sentences = {british}
+        Assert.Equal("English (British)", CallPrivate(assessment, "DetectLanguage", british))
+        assessment.Sentences = {"Wir haben heute keine Zeit, weil wir mit unseren Kindern nach Hause gehen und dort zusammen essen wollen."}
+        Assert.Equal("Uncertain", CallPrivate(assessment, "DetectLanguage", ""))
+        assessment.Sentences = {"Wir haben heute keine Zeit, weil wir mit unseren Kindern nach Hause gehen und dort zusammen essen wollen, aber morgen werden wir wieder bei euch sein und dann können wir über alles reden."}
+        Assert.Equal("German", CallPrivate(assessment, "DetectLanguage", ""))
+        assessment.Sentences = {"Saya sudah bilang kepada mereka bahwa kami akan datang nanti untuk membantu dengan semua pekerjaan yang harus dilakukan sebelum hari raya tiba, tetapi mereka belum menjawab."}
+        Assert.Equal("Indonesian", CallPrivate(assessment, "DetectLanguage", ""))
     End Sub
 End Class

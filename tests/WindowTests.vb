@@ -54,7 +54,7 @@ Public Class WindowTests
         FreshInstall()
         OpenWindow()
         Dim first = DecodeText(IO.File.ReadLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "CIP.dat"), Text.Encoding.Default).First).Split(","c)
-        Dim assessment As New aaèyëùwrrmïór
+        Dim assessment As New Assessment
         Assert.Equal(first(2).ToLower, CallPrivate(assessment, "LookupIpRange", CLng(first(0)) + 1))
         Assert.Equal("", CallPrivate(assessment, "LookupIpRange", CLng(first(0)) - 1))
     End Sub
