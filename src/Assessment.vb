@@ -20,14 +20,14 @@ Partial Public Class Assessment
     Public OffensiveCount As Integer
     Public ProfanityCount As Integer
     Public AdultCount As Integer
-    Friend Links() As modMAIN.íý6qvuó
+    Friend Links() As modMAIN.PageLink
     Public PageFailed As Boolean
     Public TrustLevel As Integer
     Public Findings As String = ""
 
     Public Sub New()
-        e5åêvêá2nøû = New èûíiviélâö
-        qüxhïòáâðrchiveprefix = "http://web.archive.org/web/*/"
+        pageFetch = New PageFetch
+        ArchivePrefix = "http://web.archive.org/web/*/"
         ' Country names of the two-letter codes, from the framework's region data.
         Dim codes As New List(Of String), names As New List(Of String)
         For Each culture As Globalization.CultureInfo In Globalization.CultureInfo.GetCultures(Globalization.CultureTypes.SpecificCultures)
@@ -40,12 +40,12 @@ Partial Public Class Assessment
             Catch ex As ArgumentException
             End Try
         Next
-        ïèéõkvfûbèøáçü = codes.ToArray
-        nñááïêu7ÿèçðr3çyë = names.ToArray
-        mèúüälymïnbsnhöòûòkug = New String() {"com", "net", "org", "edu", "gov", "mil", "int", "info", "biz", "name", "pro", "aero", "coop", "museum", "mobi", "asia", "jobs", "tel", "travel", "cat", "uk", "eu"}.Concat(codes).ToArray
-        zclbwùgpiëðýîkýuèvðóïëãÿ = New String() {"Commercial", "Network", "Organisation", "Education (United States)", "Government (United States)", "Military (United States)", "International Organisation", "Information", "Business", "Individual", "Profession", "Air Transport", "Co-operative", "Museum", "Mobile", "Asia-Pacific", "Employment", "Contact Data", "Travel", "Catalan", "United Kingdom", "European Union"}.Concat(names).ToArray
-        þndsljðguôêbûpâóömòrífë = New String() {"co", "com", "net", "org", "ac", "edu", "gov", "gob", "mil", "ltd", "plc", "sch", "nhs", "police", "me", "or", "ne", "go"}
-        akúqodøðþfnûxøäñäfßèhd7öûo = New String() {"Company", "Commercial", "Network", "Organisation", "Academic", "Education", "Government", "Government", "Military", "Limited Company", "Public Limited Company", "School", "National Health Service", "Police", "Personal", "Organisation", "Network", "Government"}
+        prefixes = codes.ToArray
+        prefixNames = names.ToArray
+        suffixes = New String() {"com", "net", "org", "edu", "gov", "mil", "int", "info", "biz", "name", "pro", "aero", "coop", "museum", "mobi", "asia", "jobs", "tel", "travel", "cat", "uk", "eu"}.Concat(codes).ToArray
+        suffixNames = New String() {"Commercial", "Network", "Organisation", "Education (United States)", "Government (United States)", "Military (United States)", "International Organisation", "Information", "Business", "Individual", "Profession", "Air Transport", "Co-operative", "Museum", "Mobile", "Asia-Pacific", "Employment", "Contact Data", "Travel", "Catalan", "United Kingdom", "European Union"}.Concat(names).ToArray
+        secondarySuffixes = New String() {"co", "com", "net", "org", "ac", "edu", "gov", "gob", "mil", "ltd", "plc", "sch", "nhs", "police", "me", "or", "ne", "go"}
+        secondarySuffixNames = New String() {"Company", "Commercial", "Network", "Organisation", "Academic", "Education", "Government", "Government", "Military", "Limited Company", "Public Limited Company", "School", "National Health Service", "Police", "Personal", "Organisation", "Network", "Government"}
     End Sub
 
     ''' <summary>
@@ -54,16 +54,16 @@ Partial Public Class Assessment
     ''' each part found, and Findings says what the level rests on.
     ''' </summary>
     Public Function Assess(ByVal entityName As String, ByVal address As String, ByVal email As String, ByVal isBusiness As Boolean, ByVal sizeIndex As Integer, ByVal historyIndex As Integer, ByVal proxyName As String, ByVal proxyPort As Integer, ByVal useProxy As Boolean, ByVal useSystemProxy As Boolean) As Integer
-        ðï6ezöþçrøae = If(useSystemProxy, "", proxyName & ":" & proxyPort)
-        ôê8âdd8æpêhïbyßäáò = useProxy
+        proxyAddress = If(useSystemProxy, "", proxyName & ":" & proxyPort)
+        proxyEnabled = useProxy
         Dim url As String = "http://" & NormalizeUrl(address)
         PathDepth = CountSlashes(NormalizeUrl(address))
-        âaõwùéeþme = UrlToHost(url)
-        çûúëåk0çddè = StripWwwPrefix(UrlToBareDomain(url))
+        HostName = UrlToHost(url)
+        BareDomain = StripWwwPrefix(UrlToBareDomain(url))
 
         Dim html As String = FetchPage(url)
         RaiseEvent PartDone("page")
-        If ßódnsâòqb Then Return -1
+        If Cancelled Then Return -1
         If PageFailed Then
             TrustLevel = 0
             Findings = "The website could not be reached"
@@ -71,48 +71,48 @@ Partial Public Class Assessment
         End If
 
         ' A page that is only a refresh or a frame set is followed once.
-        Links = ExtractLinks(html, âaõwùéeþme)
-        Dim text As String = õxáæáüôæwàewûñy(html)
-        æèqvcûcv = GetSourceLinks(Links)
+        Links = ExtractLinks(html, HostName)
+        Dim text As String = HtmlToText(html)
+        SourceLinks = GetSourceLinks(Links)
         Dim nextUrl As String = GetFirstContentLink(Links)
-        If nextUrl = "" And æèqvcûcv.Length > 0 Then nextUrl = æèqvcûcv(0)
+        If nextUrl = "" And SourceLinks.Length > 0 Then nextUrl = SourceLinks(0)
         If text.Length < 80 And nextUrl <> "" Then
             html = FetchPage(nextUrl)
-            If ßódnsâòqb Then Return -1
+            If Cancelled Then Return -1
             Links = ExtractLinks(html, UrlToHost(nextUrl))
-            text = õxáæáüôæwàewûñy(html)
+            text = HtmlToText(html)
         End If
         RaiseEvent PartDone("links")
 
         Dim titleMatch As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(html, "<title[^>]*>(.*?)</title>", System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.Singleline)
         Title = WebUtility.HtmlDecode(titleMatch.Groups(1).Value).Trim
-        Sentences = óóòyiæóùúúâîúñh3dèÿøâyþ(text)
+        Sentences = SplitSentences(text)
         Language = DetectLanguage(text)
         RaiseEvent PartDone("language")
-        If ßódnsâòqb Then Return -1
+        If Cancelled Then Return -1
 
         QueryArchive()
         RaiseEvent PartDone("archive")
-        If ßódnsâòqb Then Return -1
+        If Cancelled Then Return -1
 
-        NameMatch = CountMatchingWords(çûúëåk0çddè, entityName)
+        NameMatch = CountMatchingWords(BareDomain, entityName)
         RaiseEvent PartDone("name")
 
-        àçr0oúñæffix = GetTopLevelDomain(çûúëåk0çddè)
-        ìaój8nsecondarysuffix = GetSecondLevelDomain(çûúëåk0çddè)
-        SuffixName = LookupSuffixName(àçr0oúñæffix)
-        SecondarySuffixName = LookupSecondarySuffixName(ìaój8nsecondarysuffix)
+        Suffix = GetTopLevelDomain(BareDomain)
+        SecondarySuffix = GetSecondLevelDomain(BareDomain)
+        SuffixName = LookupSuffixName(Suffix)
+        SecondarySuffixName = LookupSecondarySuffixName(SecondarySuffix)
         RaiseEvent PartDone("domain")
 
-        kãéöméûaz = ResolveIpAddress(çûúëåk0çddè)
-        ßpõíáëôé = IpToNumber(kãéöméûaz)
-        ìzçmféûb = LookupIpRange(ßpõíáëôé)
-        CountryName = LookupPrefixName(ìzçmféûb)
+        IpAddress = ResolveIpAddress(BareDomain)
+        IpNumber = IpToNumber(IpAddress)
+        CountryCode = LookupIpRange(IpNumber)
+        CountryName = LookupPrefixName(CountryCode)
         RaiseEvent PartDone("host")
-        If ßódnsâòqb Then Return -1
+        If Cancelled Then Return -1
 
         Dim lowerText As String = " " & text.ToLower & " "
-        Dim keywordCount As Integer = (From link In Links Where ParkedDomainKeywords.Any(Function(k) String.Equals(k, If(link.pbäbzwü, "").Trim, StringComparison.OrdinalIgnoreCase))).Count
+        Dim keywordCount As Integer = (From link In Links Where ParkedDomainKeywords.Any(Function(k) String.Equals(k, If(link.Text, "").Trim, StringComparison.OrdinalIgnoreCase))).Count
         ParkedDomain = DomainParkingHosts.Any(Function(h) html.ToLower.Contains(h)) Or DomainParkingNames.Any(Function(n) lowerText.Contains(n.ToLower)) Or keywordCount >= 8
         Forum = ForumKeywords.Where(Function(k) lowerText.Contains(k.ToLower)).Count >= 5
         OffensiveCount = OffensiveWords.Where(Function(w) lowerText.Contains(w.ToLower)).Count
@@ -143,11 +143,11 @@ Partial Public Class Assessment
             level -= 1 : notes.Add("name does not match the domain")
         End If
         Dim age As Integer = -1
-        If píááðsfåí2ró8mónsçjñÿb > 0 Then
-            level += è3qïéíiióálïoè1tê2ó4 / 4
-            If býæùáäðñõmp2lk1í4bíâßé > 1990 Then age = býæùáäðñõmp2lk1í4bíâßé - jùáëbôa1yâqjvtêêæácîûæûâ
-            notes.Add("archive: " & píááðsfåí2ró8mónsçjñÿb & " captures over " & age & " years, score " & Format(è3qïéíiióálïoè1tê2ó4, "0.0"))
-        ElseIf píááðsfåí2ró8mónsçjñÿb = 0 Then
+        If ArchiveMatches > 0 Then
+            level += ArchiveScore / 4
+            If LastArchiveYear > 1990 Then age = LastArchiveYear - FirstArchiveYear
+            notes.Add("archive: " & ArchiveMatches & " captures over " & age & " years, score " & Format(ArchiveScore, "0.0"))
+        ElseIf ArchiveMatches = 0 Then
             level -= 1 : age = 0 : notes.Add("no archive record")
         Else
             notes.Add("archive not reached")
@@ -172,9 +172,9 @@ Partial Public Class Assessment
         Else
             notes.Add("language " & Language)
         End If
-        If ìzçmféûb = "" Then
+        If CountryCode = "" Then
             level -= 1 : notes.Add("hosting country unknown")
-        ElseIf ìzçmféûb = àçr0oúñæffix Then
+        ElseIf CountryCode = Suffix Then
             level += 1 : notes.Add("hosted in " & CountryName & ", as its domain ending says")
         Else
             notes.Add("hosted in " & CountryName)
@@ -188,20 +188,20 @@ Partial Public Class Assessment
     ''' the fetch fails, is cancelled or takes longer than 99 seconds.
     ''' </summary>
     Private Function FetchPage(ByVal url As String) As String
-        e5åêvêá2nøû.qóþøþöõazêëj(url, False, "", ðï6ezöþçrøae, ôê8âdd8æpêhïbyßäáò)
+        pageFetch.Start(url, False, "", proxyAddress, proxyEnabled)
         Dim W As New Stopwatch
         W.Start()
-        While e5åêvêá2nøû.rs9â
+        While pageFetch.Running
             Threading.Thread.Sleep(60)
             System.Windows.Forms.Application.DoEvents()
-            If ßódnsâòqb = True Or W.ElapsedMilliseconds > 99000 Then
-                e5åêvêá2nøû.CANCEL()
+            If Cancelled = True Or W.ElapsedMilliseconds > 99000 Then
+                pageFetch.Cancel()
                 Exit While
             End If
         End While
-        PageFailed = e5åêvêá2nøû.óyìådáxvá5g Or ßódnsâòqb
+        PageFailed = pageFetch.Failed Or Cancelled
         If PageFailed Then Return ""
-        Return e5åêvêá2nøû.bfhìsqnþfðk9
+        Return pageFetch.Page
     End Function
 
     ''' <summary>
@@ -216,7 +216,7 @@ Partial Public Class Assessment
     ''' How much of b stands in a: the longest run of b found in a, as a share of b's length, from
     ''' 0 to 1. Case is ignored.
     ''' </summary>
-    Private Function ðtôáìwæüôjoéaa(ByVal a As String, ByVal b As String) As Single
+    Private Function Similarity(ByVal a As String, ByVal b As String) As Single
         If a = "" Or b = "" Then Return 0
         a = a.ToLower : b = b.ToLower
         Dim longest As Integer = 0
@@ -232,35 +232,35 @@ Partial Public Class Assessment
     ''' The text of an HTML page, one line per block: scripts and styles are dropped, block tags
     ''' end a line, other tags become a space, and entities are decoded.
     ''' </summary>
-    Private Function õxáæáüôæwàewûñy(ByVal html As String) As String
+    Private Function HtmlToText(ByVal html As String) As String
         If html Is Nothing Then Return ""
         Dim options As System.Text.RegularExpressions.RegexOptions = System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.Singleline
         Dim text As String = System.Text.RegularExpressions.Regex.Replace(html, "<(script|style|title)[^>]*>.*?</\1\s*>", vbLf, options)
         text = System.Text.RegularExpressions.Regex.Replace(text, "</?(p|div|br|li|ul|ol|h[1-6]|tr|td|th|table|body|head|html|form|frame|frameset|meta|hr|section|header|footer|nav)\b[^>]*>", vbLf, options)
         text = System.Text.RegularExpressions.Regex.Replace(text, "<[^>]*>", " ")
         text = WebUtility.HtmlDecode(text)
-        Return String.Join(vbLf, óóòyiæóùúúâîúñh3dèÿøâyþ(text))
+        Return String.Join(vbLf, SplitSentences(text))
     End Function
 
     ''' <summary>
     ''' The sentences of a text: its lines, with white space folded and empty lines left out.
     ''' </summary>
-    Private Function óóòyiæóùúúâîúñh3dèÿøâyþ(ByVal text As String) As String()
+    Private Function SplitSentences(ByVal text As String) As String()
         Return text.Split(New Char() {vbCr, vbLf}).Select(Function(l) System.Text.RegularExpressions.Regex.Replace(l, "\s+", " ").Trim).Where(Function(l) l <> "").ToArray
     End Function
 
     ''' <summary>
     ''' The number of captures in an archive listing: the lines that are a date such as
-    ''' "Mar 04, 2001". The newest year goes to býæùáäðñõmp2lk1í4bíâßé and the oldest to
-    ''' jùáëbôa1yâqjvtêêæácîûæûâ.
+    ''' "Mar 04, 2001". The newest year goes to LastArchiveYear and the oldest to
+    ''' FirstArchiveYear.
     ''' </summary>
-    Private Function víýùñÿ6êgûðbæsùìevas2m(ByVal lines() As String) As Integer
+    Private Function CountArchiveCaptures(ByVal lines() As String) As Integer
         Dim count As Integer = 0
         Dim captured As Date
         For Each line As String In lines
             If Date.TryParseExact(line, "MMM dd, yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, captured) Then
-                If count = 0 Or captured.Year > býæùáäðñõmp2lk1í4bíâßé Then býæùáäðñõmp2lk1í4bíâßé = captured.Year
-                If count = 0 Or captured.Year < jùáëbôa1yâqjvtêêæácîûæûâ Then jùáëbôa1yâqjvtêêæácîûæûâ = captured.Year
+                If count = 0 Or captured.Year > LastArchiveYear Then LastArchiveYear = captured.Year
+                If count = 0 Or captured.Year < FirstArchiveYear Then FirstArchiveYear = captured.Year
                 count += 1
             End If
         Next
@@ -270,7 +270,7 @@ Partial Public Class Assessment
     ''' <summary>
     ''' The page count of an archive listing: the highest number on its "Pages:" line, 0 without one.
     ''' </summary>
-    Private Function iõõgñbvàhæø7y0e(ByVal lines() As String) As Integer
+    Private Function CountArchivePages(ByVal lines() As String) As Integer
         For Each line As String In lines
             If line.StartsWith("Pages:") Then Return SplitWords(Mid(line, 7)).Select(Function(p) CInt(Val(p))).Max
         Next

@@ -1,11 +1,11 @@
 ''' <summary>
-''' Fetches one page in the background. rs9â stays True while the fetch runs, óyìådáxvá5g is True
-''' when it failed or was cancelled, and bfhìsqnþfðk9 holds the page.
+''' Fetches one page in the background. Running stays True while the fetch runs, Failed is True
+''' when it failed or was cancelled, and Page holds the page.
 ''' </summary>
-Public Class èûíiviélâö
-    Public rs9â As Boolean
-    Public óyìådáxvá5g As Boolean
-    Public bfhìsqnþfðk9 As String = ""
+Public Class PageFetch
+    Public Running As Boolean
+    Public Failed As Boolean
+    Public Page As String = ""
     Private request As HttpWebRequest
 
     ''' <summary>
@@ -13,10 +13,10 @@ Public Class èûíiviélâö
     ''' request goes through proxy ("host:port"), or through the system's proxy when proxy is "";
     ''' without it the request goes straight to the site.
     ''' </summary>
-    Public Sub qóþøþöõazêëj(ByVal url As String, ByVal usePost As Boolean, ByVal postData As String, ByVal proxy As String, ByVal useProxy As Boolean)
-        rs9â = True
-        óyìådáxvá5g = False
-        bfhìsqnþfðk9 = ""
+    Public Sub Start(ByVal url As String, ByVal usePost As Boolean, ByVal postData As String, ByVal proxy As String, ByVal useProxy As Boolean)
+        Running = True
+        Failed = False
+        Page = ""
         Dim worker As New Threading.Thread(Sub() Fetch(url, usePost, postData, proxy, useProxy))
         worker.IsBackground = True
         worker.Start()
@@ -40,16 +40,16 @@ Public Class èûíiviélâö
                 request.GetRequestStream().Write(body, 0, body.Length)
             End If
             Using response As WebResponse = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
-                bfhìsqnþfðk9 = reader.ReadToEnd()
+                Page = reader.ReadToEnd()
             End Using
         Catch ex As Exception
-            óyìådáxvá5g = True
+            Failed = True
         End Try
-        rs9â = False
+        Running = False
     End Sub
 
-    Public Sub CANCEL()
-        óyìådáxvá5g = True
+    Public Sub Cancel()
+        Failed = True
         If request IsNot Nothing Then request.Abort()
     End Sub
 End Class

@@ -382,9 +382,9 @@ Partial Public Class ÿöþëåc2
         TextBox8.Text = currentEntityName
         TextBox6.Text = assessment.Title
         TextBox4.Text = CStr(level)
-        LinkLabel1.Text = "http://" & assessment.âaõwùéeþme
+        LinkLabel1.Text = "http://" & assessment.HostName
         LinkLabel1.Visible = True
-        Dim countryCode As String = If(assessment.ìzçmféûb, "").ToUpper
+        Dim countryCode As String = If(assessment.CountryCode, "").ToUpper
         If ImageList1.Images.ContainsKey(countryCode & ".gif") Then PictureBox11.Image = ImageList1.Images(countryCode & ".gif") : PictureBox11.Visible = True
         Label15.Text = If(countryCode = "", "-", countryCode)
         ToolTip1.SetToolTip(PictureBox11, assessment.CountryName)
@@ -397,7 +397,7 @@ Partial Public Class ÿöþëåc2
     End Sub
 
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
-        If assessment IsNot Nothing Then assessment.ßódnsâòqb = True
+        If assessment IsNot Nothing Then assessment.Cancelled = True
     End Sub
 
     Private Sub ClearResults()

@@ -386,20 +386,20 @@ Module modMAIN
     ''' A link of a page: its address, its text, and whether it is a refresh (content) or a frame
     ''' (source) link.
     ''' </summary>
-    Public Structure íý6qvuó
-        Public uåö As String
-        Public pbäbzwü As String
-        Public èíúöímîväij As Boolean
-        Public øuxîñähæÿãüâófîx As Boolean
+    Public Structure PageLink
+        Public Url As String
+        Public Text As String
+        Public IsContent As Boolean
+        Public IsSource As Boolean
     End Structure
 
     ''' <summary>
     ''' A tag of a page: its name, its attributes and the text that follows it.
     ''' </summary>
     Public Structure HTMLTagList
-        Public xnîùûûí As String
-        Public méôçsèoè5j() As String
-        Public näíéïîm1ùuüörfê7 As String
+        Public Name As String
+        Public Attributes() As String
+        Public Text As String
     End Structure
 
     Public Structure ItemRecord

@@ -1,38 +1,38 @@
 Partial Public Class Assessment
 
-    Public ßpõíáëôé As Long  'decimal 1.2.3.4 formatted to integer (256^3* + 256^2*  + 256*  + 1)
-    Public kãéöméûaz As String
-    Public ßódnsâòqb As Boolean
+    Public IpNumber As Long  'decimal 1.2.3.4 formatted to integer (256^3* + 256^2*  + 256*  + 1)
+    Public IpAddress As String
+    Public Cancelled As Boolean
 
-    Public æèqvcûcv() As String
-    Private çxîå7rjó9qðgoñýäßöæneëè As String
+    Public SourceLinks() As String
+    Private archivePage As String
 
-    Public âaõwùéeþme As String
-    Public àçr0oúñæffix As String
-    Public ìaój8nsecondarysuffix As String
-    Public ìzçmféûb As String
-    Public qüxhïòáâðrchiveprefix As String
-    Private e5åêvêá2nøû As èûíiviélâö
+    Public HostName As String
+    Public Suffix As String
+    Public SecondarySuffix As String
+    Public CountryCode As String
+    Public ArchivePrefix As String
+    Private pageFetch As PageFetch
 #Region "Variables"
     ''' <summary>
     ''' Set to 0 when the archive reports no matches and to -2 when no usable result arrives.
     ''' </summary>
-    Public píááðsfåí2ró8mónsçjñÿb As Integer  'matches
-    Public ázûìâycdánïrçâúâý6rìõôoüìiá3changed As Integer
-    Public jùáëbôa1yâqjvtêêæácîûæûâ As Integer
-    Public býæùáäðñõmp2lk1í4bíâßé As Integer
-    Public è3qïéíiióálïoè1tê2ó4 As Single  'match_index
-    Public måyhß2ãåfùð9æùÿmzväÿñþscore As Single  'match_index
-    Public úêcëhñ2ýûeíyõnêíqò8üççgml As Single  'match_index
-    Public çûúëåk0çddè As String  'primary_domain_ending
-    Private mèúüälymïnbsnhöòûòkug() As String
-    Private zclbwùgpiëðýîkýuèvðóïëãÿ() As String
-    Private ïèéõkvfûbèøáçü() As String
-    Private nñááïêu7ÿèçðr3çyë() As String
-    Private þndsljðguôêbûpâóömòrífë() As String
-    Private akúqodøðþfnûxøäñäfßèhd7öûo() As String
-    Private ðï6ezöþçrøae As String
-    Private ôê8âdd8æpêhïbyßäáò As Boolean
+    Public ArchiveMatches As Integer
+    Public ArchivePagesPerYear As Integer
+    Public FirstArchiveYear As Integer
+    Public LastArchiveYear As Integer
+    Public ArchiveScore As Single
+    Public MatchScore As Single  'match_index
+    Public NormalizedScore As Single
+    Public BareDomain As String
+    Private suffixes() As String
+    Private suffixNames() As String
+    Private prefixes() As String
+    Private prefixNames() As String
+    Private secondarySuffixes() As String
+    Private secondarySuffixNames() As String
+    Private proxyAddress As String
+    Private proxyEnabled As Boolean
 #End Region
     Private Function CountMatchingWords(ByVal domainName As String, ByVal companyName As String) As Single
         If domainName = "" Or companyName = "" Then Return 0
@@ -53,11 +53,11 @@ Partial Public Class Assessment
         Next i
         ' The acronym built from the first letter of each name word is tried first. If it matches,
         ' its length is returned (three words give 3) and single words are not counted.
-        If ðtôáìwæüôjoéaa(domainBody, bstr) > 0.66 Then Return Len(bstr)
+        If Similarity(domainBody, bstr) > 0.66 Then Return Len(bstr)
         For i = 0 To UBound(nameWords)
             ' Otherwise the result is the number of single words scoring above 0.6 against the
             ' domain body.
-            If ðtôáìwæüôjoéaa(domainBody, nameWords(i)) > 0.6 Then currentmtch = currentmtch + 1
+            If Similarity(domainBody, nameWords(i)) > 0.6 Then currentmtch = currentmtch + 1
         Next i
         numofwordcount = currentmtch
         Return numofwordcount
@@ -74,7 +74,7 @@ Partial Public Class Assessment
         Return protodomain
     End Function
     Private Sub QueryArchive()
-        e5åêvêá2nøû.qóþøþöõazêëj(qüxhïòáâðrchiveprefix & çûúëåk0çddè, False, "", ðï6ezöþçrøae, ôê8âdd8æpêhïbyßäáò)
+        pageFetch.Start(ArchivePrefix & BareDomain, False, "", proxyAddress, proxyEnabled)
         Dim tempres As String
         Dim startpage As Integer
         Dim page_diff As Integer  'number of pages difference
@@ -82,89 +82,89 @@ Partial Public Class Assessment
         Dim page_index As Single
         Dim W As New Stopwatch
         W.Start()
-        ' Polls every 60 ms and pumps the message loop, so the form stays responsive and ßódnsâòqb
+        ' Polls every 60 ms and pumps the message loop, so the form stays responsive and Cancelled
         ' can be set while waiting. Gives up after 99 seconds.
-        While e5åêvêá2nøû.rs9â 'continues
+        While pageFetch.Running 'continues
             Threading.Thread.Sleep(60)
             System.Windows.Forms.Application.DoEvents()
-            If ßódnsâòqb = True Then
-                e5åêvêá2nøû.CANCEL()
+            If Cancelled = True Then
+                pageFetch.Cancel()
                 Threading.Thread.Sleep(300)
                 Exit While
             End If
             If W.ElapsedMilliseconds > 99000 Then
-                e5åêvêá2nøû.CANCEL()
+                pageFetch.Cancel()
                 Threading.Thread.Sleep(300)
                 Exit While
             End If
         End While
-        ' A result is read only when óyìådáxvá5g is False and the run was not cancelled.
-        If e5åêvêá2nøû.óyìådáxvá5g = False And ßódnsâòqb = False Then
-            tempres = õxáæáüôæwàewûñy(e5åêvêá2nøû.bfhìsqnþfðk9)
-            çxîå7rjó9qðgoñýäßöæneëè = e5åêvêá2nøû.bfhìsqnþfðk9
+        ' A result is read only when Failed is False and the run was not cancelled.
+        If pageFetch.Failed = False And Cancelled = False Then
+            tempres = HtmlToText(pageFetch.Page)
+            archivePage = pageFetch.Page
             If Not tempres.ToLower.Contains("sorry, no matches") Then  'this phrase denotes no match
-                Sentences = óóòyiæóùúúâîúñh3dèÿøâyþ(tempres)
-                píááðsfåí2ró8mónsçjñÿb = víýùñÿ6êgûðbæsùìevas2m(Sentences)
-                If píááðsfåí2ró8mónsçjñÿb > 0 Then
-                    page_diff = iõõgñbvàhæø7y0e(Sentences) - 1
+                Sentences = SplitSentences(tempres)
+                ArchiveMatches = CountArchiveCaptures(Sentences)
+                If ArchiveMatches > 0 Then
+                    page_diff = CountArchivePages(Sentences) - 1
                     If page_diff < 0 Then page_diff = 0 'normally has page 1 ... the right count is maxpage - 1 ...
-                    If býæùáäðñõmp2lk1í4bíâßé > 1990 Then
-                        startpage = býæùáäðñõmp2lk1í4bíâßé - jùáëbôa1yâqjvtêêæácîûæûâ
+                    If LastArchiveYear > 1990 Then
+                        startpage = LastArchiveYear - FirstArchiveYear
                         ' The age term grows with the log of startpage. Startpage 0 gives about
                         ' 1.82, 2 gives about 5.44, and 9 gives about 12.34 before the cap to 12.
                         page_index = (Math.Log(1 + ((startpage + 1) / 3)) / 1.68) * 15 - 0.75
                         If page_index > 12 Then page_index = 12
                         ' Example: 100 matches, page_diff 5 and startpage 2 give 100 * 6 / 3 / 33,
                         ' about 6.06.
-                        match_index = ((píááðsfåí2ró8mónsçjñÿb * (page_diff * 1.2)) / (startpage + 1)) / 33
+                        match_index = ((ArchiveMatches * (page_diff * 1.2)) / (startpage + 1)) / 33
                         If match_index > 12 Then match_index = 12
-                        è3qïéíiióálïoè1tê2ó4 = ((page_index * 7) + (match_index * 5)) / 12
-                        If è3qïéíiióálïoè1tê2ó4 > 12 Then è3qïéíiióálïoè1tê2ó4 = 12
+                        ArchiveScore = ((page_index * 7) + (match_index * 5)) / 12
+                        If ArchiveScore > 12 Then ArchiveScore = 12
                     Else
                         ' When the 1990 test fails there is no age term, and the score is the
                         ' match term alone. For example, 10 matches with page_diff 3 give 10 * 3.6
                         ' / 33, about 1.09.
-                        match_index = (píááðsfåí2ró8mónsçjñÿb * (page_diff * 1.2)) / 33
+                        match_index = (ArchiveMatches * (page_diff * 1.2)) / 33
                         If match_index > 12 Then match_index = 12
-                        è3qïéíiióálïoè1tê2ó4 = match_index
-                        If è3qïéíiióálïoè1tê2ó4 > 12 Then è3qïéíiióálïoè1tê2ó4 = 12
+                        ArchiveScore = match_index
+                        If ArchiveScore > 12 Then ArchiveScore = 12
                     End If
-                    måyhß2ãåfùð9æùÿmzväÿñþscore = match_index 'for the purpose of normalization, set the current
-                    è3qïéíiióálïoè1tê2ó4 = è3qïéíiióálïoè1tê2ó4
-                    úêcëhñ2ýûeíyõnêíqò8üççgml = è3qïéíiióálïoè1tê2ó4
-                    ázûìâycdánïrçâúâý6rìõôoüìiá3changed = CInt(page_diff / (startpage + 1))     'dpage
+                    MatchScore = match_index 'for the purpose of normalization, set the current
+                    ArchiveScore = ArchiveScore
+                    NormalizedScore = ArchiveScore
+                    ArchivePagesPerYear = CInt(page_diff / (startpage + 1))     'dpage
                 End If
             Else    'no matches
-                píááðsfåí2ró8mónsçjñÿb = 0
+                ArchiveMatches = 0
                 Exit Sub
             End If
         Else
-            píááðsfåí2ró8mónsçjñÿb = -2   'cancelled, timed out or failed
+            ArchiveMatches = -2   'cancelled, timed out or failed
             Exit Sub
         End If
     End Sub
     ''' <summary>
     ''' Only the first content-flagged link is returned, or "" when there is none.
     ''' </summary>
-    Private Function GetFirstContentLink(ByVal links() As modMAIN.íý6qvuó) As String
+    Private Function GetFirstContentLink(ByVal links() As modMAIN.PageLink) As String
         Dim icurrentholderstr As String = ""
         For i = 0 To UBound(links)
-            If links(i).èíúöímîväij = True Then
-                icurrentholderstr = links(i).uåö
+            If links(i).IsContent = True Then
+                icurrentholderstr = links(i).Url
                 Exit For
             End If
         Next i
         Return icurrentholderstr
     End Function
-    Private Function GetSourceLinks(ByVal links() As modMAIN.íý6qvuó) As String()
+    Private Function GetSourceLinks(ByVal links() As modMAIN.PageLink) As String()
         ' Holds at most 13 entries (0 to 12).
         Dim sources(12) As String
         Dim i As Integer
         Dim currentIndex As Integer
         For i = 0 To UBound(links)
-            If links(i).øuxîñähæÿãüâófîx = True Then
+            If links(i).IsSource = True Then
                 currentIndex = currentIndex + 1
-                sources(currentIndex - 1) = links(i).uåö
+                sources(currentIndex - 1) = links(i).Url
                 If currentIndex > 12 Then Exit For
             End If
         Next i
@@ -188,13 +188,13 @@ Partial Public Class Assessment
         End If
         Return result
     End Function
-    Private Function ExtractLinks(ByVal html As String, ByVal domain As String) As modMAIN.íý6qvuó()
+    Private Function ExtractLinks(ByVal html As String, ByVal domain As String) As modMAIN.PageLink()
 
         Dim tagName As String, icount As Integer
         Dim attr As String = ""
         Dim isContent As Boolean
         Dim isSource As Boolean
-        Dim links() As modMAIN.íý6qvuó = New modMAIN.íý6qvuó(3000) {}
+        Dim links() As modMAIN.PageLink = New modMAIN.PageLink(3000) {}
         Dim annot_text As String
         Dim tags() As HTMLTagList
         Dim i As Integer
@@ -205,7 +205,7 @@ Partial Public Class Assessment
         If html.Trim = "" Then ReDim links(0) : Return links
         tags = ParseHtmlTags(html)
         For i = 0 To UBound(tags)
-            tagName = tags(i).xnîùûûí.Replace("<", "").Replace(">", "").Trim
+            tagName = tags(i).Name.Replace("<", "").Replace(">", "").Trim
             isSource = False
             isContent = False
             annot_text = ""
@@ -213,19 +213,19 @@ Partial Public Class Assessment
                 ' An img tag never yields a URL here. Its alt text instead becomes the text of the
                 ' previous link, so an <a> wrapping <img alt="Logo"> is labelled Logo.
                 If tagName = "img" Then
-                    For icount = 0 To UBound(tags(i).méôçsèoè5j)
-                        attr = tags(i).méôçsèoè5j(icount).Trim
+                    For icount = 0 To UBound(tags(i).Attributes)
+                        attr = tags(i).Attributes(icount).Trim
                         If attr.StartsWith("alt=") Then annot_text = Mid(attr, 5 + 1).Replace("""", "")
                     Next icount
                 Else
-                    For icount = 0 To UBound(tags(i).méôçsèoè5j)
+                    For icount = 0 To UBound(tags(i).Attributes)
                         ' After a short href or url token, the token following an "=" token may be
                         ' taken as the URL. The wait ends after more than two further tokens.
                         If expectUrl = True Then
                             expectCount = expectCount + 1
                             If expectCount > 2 Then expectUrl = False
                         End If
-                        attr = tags(i).méôçsèoè5j(icount).Trim
+                        attr = tags(i).Attributes(icount).Trim
                         If (attr.StartsWith("href") Or attr.StartsWith("content") Or attr.StartsWith("src") Or _
                            (expectUrl = True And prevAttr = "=")) AndAlso Len(attr) > 1 + 3 + 4 Then
                             If attr.StartsWith("href") Or attr.StartsWith("content") Or attr.StartsWith("src") Then
@@ -233,25 +233,25 @@ Partial Public Class Assessment
                                     ' Position 6 is the first character after href=, so a leading
                                     ' quote is skipped. For example, href="/a" gives /a.
                                     If Mid(attr, 4 + 2, 1) = """" Then
-                                        links(linkCount).uåö = Mid(attr, 4 + 3).Replace("""", "").Trim
+                                        links(linkCount).Url = Mid(attr, 4 + 3).Replace("""", "").Trim
                                     Else
-                                        links(linkCount).uåö = Mid(attr, 4 + 2).Trim
+                                        links(linkCount).Url = Mid(attr, 4 + 2).Trim
                                     End If
                                 ElseIf attr.StartsWith("content") And prevAttr.EndsWith("""refresh""") Then
                                     ' For content="0;url=/next" the u of url= sits at position 12.
                                     ' It sits at 13 for a two-character delay such as "10;url=".
                                     ' The URL starts four characters after it.
                                     If Mid(attr, 6 + 6, 4) = "url=" Then
-                                        links(linkCount).uåö = Mid(attr, 6 + 10).Replace("""", "").Trim
+                                        links(linkCount).Url = Mid(attr, 6 + 10).Replace("""", "").Trim
                                     End If
                                     If Mid(attr, 6 + 7, 4) = "url=" Then
-                                        links(linkCount).uåö = Mid(attr, 6 + 11).Replace("""", "").Trim
+                                        links(linkCount).Url = Mid(attr, 6 + 11).Replace("""", "").Trim
                                     End If
                                 ElseIf attr.StartsWith("src") Then
                                     If Mid(attr, 3 + 2, 1) = """" Then
-                                        links(linkCount).uåö = Mid(attr, 3 + 3).Replace("""", "").Trim
+                                        links(linkCount).Url = Mid(attr, 3 + 3).Replace("""", "").Trim
                                     Else
-                                        links(linkCount).uåö = Mid(attr, 3 + 2).Trim
+                                        links(linkCount).Url = Mid(attr, 3 + 2).Trim
                                     End If
                                 End If
                                 If attr.StartsWith("content") Then isContent = True
@@ -261,9 +261,9 @@ Partial Public Class Assessment
                             Else
                                 ' A token such as 0;url=/next gives /next.
                                 If Mid(attr, 1 + 2, 4) = "url=" Then
-                                    links(linkCount).uåö = Mid(attr, 1 + 6).Replace("""", "").Trim
+                                    links(linkCount).Url = Mid(attr, 1 + 6).Replace("""", "").Trim
                                 Else
-                                    links(linkCount).uåö = attr.Replace("""", "").Trim
+                                    links(linkCount).Url = attr.Replace("""", "").Trim
                                 End If
                                 If attr.StartsWith("content") Then isContent = True
                                 If Not attr.StartsWith("src") Then Exit For
@@ -276,27 +276,27 @@ Partial Public Class Assessment
                         prevAttr = attr
                     Next icount
                 End If
-                If links(linkCount).uåö <> "" Then
+                If links(linkCount).Url <> "" Then
 
                     ' Script, fragment and .msi/.exe/.zip links do not advance linkCount, so they
                     ' are never returned.
-                    If Not links(linkCount).uåö.StartsWith("javascript") And Not links(linkCount).uåö.StartsWith("#") And _
-                        Not links(linkCount).uåö.EndsWith(".msi") And Not links(linkCount).uåö.EndsWith(".exe") And Not links(linkCount).uåö.EndsWith(".zip") Then
-                        If Not System.Text.RegularExpressions.Regex.IsMatch(links(linkCount).uåö, "^[a-z][a-z0-9+.-]*:") Then
-                            If links(linkCount).uåö.StartsWith("/") Then
-                                links(linkCount).uåö = "http://" & domain & links(linkCount).uåö
+                    If Not links(linkCount).Url.StartsWith("javascript") And Not links(linkCount).Url.StartsWith("#") And _
+                        Not links(linkCount).Url.EndsWith(".msi") And Not links(linkCount).Url.EndsWith(".exe") And Not links(linkCount).Url.EndsWith(".zip") Then
+                        If Not System.Text.RegularExpressions.Regex.IsMatch(links(linkCount).Url, "^[a-z][a-z0-9+.-]*:") Then
+                            If links(linkCount).Url.StartsWith("/") Then
+                                links(linkCount).Url = "http://" & domain & links(linkCount).Url
                             Else
-                                links(linkCount).uåö = "http://" & domain & "/" & links(linkCount).uåö
+                                links(linkCount).Url = "http://" & domain & "/" & links(linkCount).Url
                             End If
                         End If
                         ' The link text is the text run that ParseHtmlTags paired with this tag.
-                        links(linkCount).pbäbzwü = tags(i).näíéïîm1ùuüörfê7
-                        links(linkCount).èíúöímîväij = isContent
-                        links(linkCount).øuxîñähæÿãüâófîx = isSource
+                        links(linkCount).Text = tags(i).Text
+                        links(linkCount).IsContent = isContent
+                        links(linkCount).IsSource = isSource
                         linkCount = linkCount + 1
                     End If  'javascript
                 ElseIf annot_text <> "" And linkCount > 0 Then
-                    links(linkCount - 1).pbäbzwü = annot_text
+                    links(linkCount - 1).Text = annot_text
                 End If
             End If
         Next i
@@ -338,7 +338,7 @@ Partial Public Class Assessment
             ' Names without attributes, such as <br>, already end in ">". Others get one, so
             ' ExtractLinks strips both brackets alike.
             If Not token.EndsWith(">") Then token = token & ">"
-            tags(tagCount).xnîùûûí = token
+            tags(tagCount).Name = token
             token = ""
             inQuotes = False
             readyfortext = False
@@ -371,7 +371,7 @@ Partial Public Class Assessment
             ' With no attributes the array becomes zero-length.
             attrCount = attrCount - 1
             ReDim Preserve tempatt_array(attrCount)
-            tags(tagCount).méôçsèoè5j = tempatt_array
+            tags(tagCount).Attributes = tempatt_array
             tagCount = tagCount + 1
         Next
         tagCount = tagCount - 1
@@ -381,7 +381,7 @@ Partial Public Class Assessment
         ' are dropped.
         For Each textMatch In tagtxttag
             token = textMatch.Value.Replace("<", "").Replace(">", "").Trim
-            tags(textIndex).näíéïîm1ùuüörfê7 = token
+            tags(textIndex).Text = token
             textIndex = textIndex + 1
             If textIndex > tagCount Then Exit For
         Next
@@ -492,27 +492,27 @@ Partial Public Class Assessment
     End Function
 
     ''' <summary>
-    ''' Parallel arrays: entry i of ïèéõkvfûbèøáçü maps to entry i of nñááïêu7ÿèçðr3çyë. Matching is
+    ''' Parallel arrays: entry i of prefixes maps to entry i of prefixNames. Matching is
     ''' case-insensitive, the first match wins, and "" is returned when absent.
     ''' </summary>
     Private Function LookupPrefixName(ByVal prefix As String) As String
         Dim index As Integer
-        For index = 0 To UBound(ïèéõkvfûbèøáçü)
-            If prefix.ToLower = ïèéõkvfûbèøáçü(index).ToLower Then LookupPrefixName = nñááïêu7ÿèçðr3çyë(index) : Exit Function
+        For index = 0 To UBound(prefixes)
+            If prefix.ToLower = prefixes(index).ToLower Then LookupPrefixName = prefixNames(index) : Exit Function
         Next
         Return ""
     End Function
     Private Function LookupSecondarySuffixName(ByVal secondarySuffix As String) As String
         Dim loop1 As Integer
-        For loop1 = 0 To UBound(þndsljðguôêbûpâóömòrífë)
-            If secondarySuffix.ToLower = þndsljðguôêbûpâóömòrífë(loop1).ToLower Then LookupSecondarySuffixName = akúqodøðþfnûxøäñäfßèhd7öûo(loop1) : Exit Function
+        For loop1 = 0 To UBound(secondarySuffixes)
+            If secondarySuffix.ToLower = secondarySuffixes(loop1).ToLower Then LookupSecondarySuffixName = secondarySuffixNames(loop1) : Exit Function
         Next
         Return ""
     End Function
     Private Function LookupSuffixName(ByVal suffix As String) As String
         Dim index As Integer
-        For index = 0 To UBound(mèúüälymïnbsnhöòûòkug)
-            If suffix.ToLower = mèúüälymïnbsnhöòûòkug(index).ToLower Then Return zclbwùgpiëðýîkýuèvðóïëãÿ(index)
+        For index = 0 To UBound(suffixes)
+            If suffix.ToLower = suffixes(index).ToLower Then Return suffixNames(index)
         Next
         Return ""
     End Function

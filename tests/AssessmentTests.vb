@@ -43,7 +43,7 @@ Public Class AssessmentTests
         assessment.Assess("Boulangerie Dupont", "boulangerie-dupont.example", "", True, 0, 4, "127.0.0.1", Web.Port, True, False)
         Assert.Equal("French", assessment.Language)
         Assert.Equal("Boulangerie Dupont - Pain et viennoiseries artisanales", assessment.Title)
-        Assert.Equal(3, assessment.píááðsfåí2ró8mónsçjñÿb)
+        Assert.Equal(3, assessment.ArchiveMatches)
         Assert.Contains("archive age short of the claimed history", assessment.Findings)
     End Sub
 
@@ -53,14 +53,14 @@ Public Class AssessmentTests
         OpenWindow()
         Dim assessment As New Assessment
         assessment.Assess("Best Deals", "bestdeals-online.example", "", True, 0, 0, "127.0.0.1", Web.Port, True, False)
-        Assert.Equal(0, assessment.píááðsfåí2ró8mónsçjñÿb)
-        Assert.Equal(0, assessment.è3qïéíiióálïoè1tê2ó4)
+        Assert.Equal(0, assessment.ArchiveMatches)
+        Assert.Equal(0, assessment.ArchiveScore)
         Assert.True(assessment.ParkedDomain)
         IO.Directory.CreateDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost"))
         IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites", "localhost", "index.html"), "<html><head><title>Local</title></head><body>A page served on this machine.</body></html>")
         assessment = New Assessment
         assessment.Assess("Local", "www.localhost", "", True, 0, 0, "127.0.0.1", Web.Port, True, False)
-        Assert.Equal("127.0.0.1", assessment.kãéöméûaz)
+        Assert.Equal("127.0.0.1", assessment.IpAddress)
     End Sub
 
     <Fact>
@@ -83,17 +83,17 @@ Public Class AssessmentTests
     <Fact>
     Public Sub LinksAreTakenFromHrefRefreshAndFrame()
         Dim assessment As New Assessment
-        Dim links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""/a.html"">Home</a><meta http-equiv=""refresh"" content=""0;url=/next.html""><frame src=""main.html"">", "x.example"), modMAIN.íý6qvuó())
-        Assert.Equal({"http://x.example/a.html", "http://x.example/next.html", "http://x.example/main.html"}, links.Select(Function(l) l.uåö).ToArray)
-        Assert.Equal("Home", links(0).pbäbzwü)
-        Assert.True(links(1).èíúöímîväij)
-        Assert.True(links(2).øuxîñähæÿãüâófîx)
-        links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""https://secure.example/pay"">Pay</a>", "x.example"), modMAIN.íý6qvuó())
-        Assert.Equal("https://secure.example/pay", links(0).uåö)
-        Assert.Single(CType(CallPrivate(assessment, "ExtractLinks", "  " & vbCrLf, "x.example"), modMAIN.íý6qvuó()))
-        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Repeat("<p>", 15001)) & "<a href=""/last.html"">Last</a>", "x.example"), modMAIN.íý6qvuó())
-        Assert.Equal("http://x.example/last.html", links.Last.uåö)
-        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Range(1, 14).Select(Function(n) "<frame src=""f" & n & ".html"">")), "x.example"), modMAIN.íý6qvuó())
+        Dim links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""/a.html"">Home</a><meta http-equiv=""refresh"" content=""0;url=/next.html""><frame src=""main.html"">", "x.example"), modMAIN.PageLink())
+        Assert.Equal({"http://x.example/a.html", "http://x.example/next.html", "http://x.example/main.html"}, links.Select(Function(l) l.Url).ToArray)
+        Assert.Equal("Home", links(0).Text)
+        Assert.True(links(1).IsContent)
+        Assert.True(links(2).IsSource)
+        links = CType(CallPrivate(assessment, "ExtractLinks", "<a href=""https://secure.example/pay"">Pay</a>", "x.example"), modMAIN.PageLink())
+        Assert.Equal("https://secure.example/pay", links(0).Url)
+        Assert.Single(CType(CallPrivate(assessment, "ExtractLinks", "  " & vbCrLf, "x.example"), modMAIN.PageLink()))
+        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Repeat("<p>", 15001)) & "<a href=""/last.html"">Last</a>", "x.example"), modMAIN.PageLink())
+        Assert.Equal("http://x.example/last.html", links.Last.Url)
+        links = CType(CallPrivate(assessment, "ExtractLinks", String.Concat(Enumerable.Range(1, 14).Select(Function(n) "<frame src=""f" & n & ".html"">")), "x.example"), modMAIN.PageLink())
         Dim sources = CType(CallPrivate(assessment, "GetSourceLinks", links), String())
         Assert.Equal(Enumerable.Range(1, 13).Select(Function(n) "http://x.example/f" & n & ".html").ToArray, sources)
     End Sub
