@@ -22,7 +22,7 @@ Partial Public Class Assessment
     Public FirstArchiveYear As Integer
     Public LastArchiveYear As Integer
     Public ArchiveScore As Single
-    Public MatchScore As Single  'match_index
+    Public MatchScore As Single  'matchTerm
     Public NormalizedScore As Single
     Public BareDomain As String
     Private suffixes() As String
@@ -36,31 +36,26 @@ Partial Public Class Assessment
 #End Region
     Private Function CountMatchingWords(ByVal domainName As String, ByVal companyName As String) As Single
         If domainName = "" Or companyName = "" Then Return 0
-        Dim wordCount As Integer
         Dim nameWords As String()
-        Dim bstr As String
+        Dim acronym As String
         Dim i As Integer
         Dim domainBody As String = ""
-        bstr = ""
+        acronym = ""
         domainBody = GetDomainBody(domainName)
         nameWords = SplitWords(companyName)
-        wordCount = 0
-        Dim numofwordcount As Single
-        Dim currentmtch As Integer = 0
-        wordCount = UBound(nameWords) + 1   'eg. portfolio has 2
+        Dim matchCount As Integer = 0
         For i = 0 To UBound(nameWords)
-            bstr += Microsoft.VisualBasic.Left(nameWords(i), 1)
+            acronym += Microsoft.VisualBasic.Left(nameWords(i), 1)
         Next i
         ' The acronym built from the first letter of each name word is tried first. If it matches,
         ' its length is returned (three words give 3) and single words are not counted.
-        If Similarity(domainBody, bstr) > 0.66 Then Return Len(bstr)
+        If Similarity(domainBody, acronym) > 0.66 Then Return Len(acronym)
         For i = 0 To UBound(nameWords)
             ' Otherwise the result is the number of single words scoring above 0.6 against the
             ' domain body.
-            If Similarity(domainBody, nameWords(i)) > 0.6 Then currentmtch = currentmtch + 1
+            If Similarity(domainBody, nameWords(i)) > 0.6 Then matchCount = matchCount + 1
         Next i
-        numofwordcount = currentmtch
-        Return numofwordcount
+        Return matchCount
     End Function
     Private Function GetDomainBody(ByVal domain As String) As String
         If domain = "" Or Not domain.Contains(".") Then Return ""
@@ -75,11 +70,11 @@ Partial Public Class Assessment
     End Function
     Private Sub QueryArchive()
         pageFetch.Start(ArchivePrefix & BareDomain, False, "", proxyAddress, proxyEnabled)
-        Dim tempres As String
-        Dim startpage As Integer
+        Dim archiveText As String
+        Dim ageYears As Integer
         Dim page_diff As Integer  'number of pages difference
-        Dim match_index As Single
-        Dim page_index As Single
+        Dim matchTerm As Single
+        Dim ageTerm As Single
         Dim W As New Stopwatch
         W.Start()
         ' Polls every 60 ms and pumps the message loop, so the form stays responsive and Cancelled
@@ -100,39 +95,38 @@ Partial Public Class Assessment
         End While
         ' A result is read only when Failed is False and the run was not cancelled.
         If pageFetch.Failed = False And Cancelled = False Then
-            tempres = HtmlToText(pageFetch.Page)
+            archiveText = HtmlToText(pageFetch.Page)
             archivePage = pageFetch.Page
-            If Not tempres.ToLower.Contains("sorry, no matches") Then  'this phrase denotes no match
-                Sentences = SplitSentences(tempres)
+            If Not archiveText.ToLower.Contains("sorry, no matches") Then  'this phrase denotes no match
+                Sentences = SplitSentences(archiveText)
                 ArchiveMatches = CountArchiveCaptures(Sentences)
                 If ArchiveMatches > 0 Then
                     page_diff = CountArchivePages(Sentences) - 1
                     If page_diff < 0 Then page_diff = 0 'normally has page 1 ... the right count is maxpage - 1 ...
                     If LastArchiveYear > 1990 Then
-                        startpage = LastArchiveYear - FirstArchiveYear
-                        ' The age term grows with the log of startpage. Startpage 0 gives about
+                        ageYears = LastArchiveYear - FirstArchiveYear
+                        ' The age term grows with the log of ageYears. An age of 0 gives about
                         ' 1.82, 2 gives about 5.44, and 9 gives about 12.34 before the cap to 12.
-                        page_index = (Math.Log(1 + ((startpage + 1) / 3)) / 1.68) * 15 - 0.75
-                        If page_index > 12 Then page_index = 12
-                        ' Example: 100 matches, page_diff 5 and startpage 2 give 100 * 6 / 3 / 33,
+                        ageTerm = (Math.Log(1 + ((ageYears + 1) / 3)) / 1.68) * 15 - 0.75
+                        If ageTerm > 12 Then ageTerm = 12
+                        ' Example: 100 matches, page_diff 5 and ageYears 2 give 100 * 6 / 3 / 33,
                         ' about 6.06.
-                        match_index = ((ArchiveMatches * (page_diff * 1.2)) / (startpage + 1)) / 33
-                        If match_index > 12 Then match_index = 12
-                        ArchiveScore = ((page_index * 7) + (match_index * 5)) / 12
+                        matchTerm = ((ArchiveMatches * (page_diff * 1.2)) / (ageYears + 1)) / 33
+                        If matchTerm > 12 Then matchTerm = 12
+                        ArchiveScore = ((ageTerm * 7) + (matchTerm * 5)) / 12
                         If ArchiveScore > 12 Then ArchiveScore = 12
                     Else
                         ' When the 1990 test fails there is no age term, and the score is the
                         ' match term alone. For example, 10 matches with page_diff 3 give 10 * 3.6
                         ' / 33, about 1.09.
-                        match_index = (ArchiveMatches * (page_diff * 1.2)) / 33
-                        If match_index > 12 Then match_index = 12
-                        ArchiveScore = match_index
+                        matchTerm = (ArchiveMatches * (page_diff * 1.2)) / 33
+                        If matchTerm > 12 Then matchTerm = 12
+                        ArchiveScore = matchTerm
                         If ArchiveScore > 12 Then ArchiveScore = 12
                     End If
-                    MatchScore = match_index 'for the purpose of normalization, set the current
-                    ArchiveScore = ArchiveScore
+                    MatchScore = matchTerm 'for the purpose of normalization, set the current
                     NormalizedScore = ArchiveScore
-                    ArchivePagesPerYear = CInt(page_diff / (startpage + 1))     'dpage
+                    ArchivePagesPerYear = CInt(page_diff / (ageYears + 1))     'dpage
                 End If
             Else    'no matches
                 ArchiveMatches = 0
@@ -147,14 +141,14 @@ Partial Public Class Assessment
     ''' Only the first content-flagged link is returned, or "" when there is none.
     ''' </summary>
     Private Function GetFirstContentLink(ByVal links() As modMAIN.PageLink) As String
-        Dim icurrentholderstr As String = ""
+        Dim contentLink As String = ""
         For i = 0 To UBound(links)
             If links(i).IsContent = True Then
-                icurrentholderstr = links(i).Url
+                contentLink = links(i).Url
                 Exit For
             End If
         Next i
-        Return icurrentholderstr
+        Return contentLink
     End Function
     Private Function GetSourceLinks(ByVal links() As modMAIN.PageLink) As String()
         ' Holds at most 13 entries (0 to 12).
@@ -182,9 +176,9 @@ Partial Public Class Assessment
     Private Function StripWwwPrefix(ByVal url As String) As String
         Dim result As String = url
         If url.ToLower.StartsWith("www2.") Then
-            result = Mid(url, 5 + 1)
+            result = Mid(url, 6)
         ElseIf url.ToLower.StartsWith("www.") Then
-            result = Mid(url, 3 + 2)
+            result = Mid(url, 5)
         End If
         Return result
     End Function
@@ -215,7 +209,7 @@ Partial Public Class Assessment
                 If tagName = "img" Then
                     For icount = 0 To UBound(tags(i).Attributes)
                         attr = tags(i).Attributes(icount).Trim
-                        If attr.StartsWith("alt=") Then annot_text = Mid(attr, 5 + 1).Replace("""", "")
+                        If attr.StartsWith("alt=") Then annot_text = Mid(attr, 6).Replace("""", "")
                     Next icount
                 Else
                     For icount = 0 To UBound(tags(i).Attributes)
@@ -227,31 +221,31 @@ Partial Public Class Assessment
                         End If
                         attr = tags(i).Attributes(icount).Trim
                         If (attr.StartsWith("href") Or attr.StartsWith("content") Or attr.StartsWith("src") Or _
-                           (expectUrl = True And prevAttr = "=")) AndAlso Len(attr) > 1 + 3 + 4 Then
+                           (expectUrl = True And prevAttr = "=")) AndAlso Len(attr) > 8 Then
                             If attr.StartsWith("href") Or attr.StartsWith("content") Or attr.StartsWith("src") Then
                                 If attr.StartsWith("href") Then
                                     ' Position 6 is the first character after href=, so a leading
                                     ' quote is skipped. For example, href="/a" gives /a.
-                                    If Mid(attr, 4 + 2, 1) = """" Then
-                                        links(linkCount).Url = Mid(attr, 4 + 3).Replace("""", "").Trim
+                                    If Mid(attr, 6, 1) = """" Then
+                                        links(linkCount).Url = Mid(attr, 7).Replace("""", "").Trim
                                     Else
-                                        links(linkCount).Url = Mid(attr, 4 + 2).Trim
+                                        links(linkCount).Url = Mid(attr, 6).Trim
                                     End If
                                 ElseIf attr.StartsWith("content") And prevAttr.EndsWith("""refresh""") Then
                                     ' For content="0;url=/next" the u of url= sits at position 12.
                                     ' It sits at 13 for a two-character delay such as "10;url=".
                                     ' The URL starts four characters after it.
-                                    If Mid(attr, 6 + 6, 4) = "url=" Then
-                                        links(linkCount).Url = Mid(attr, 6 + 10).Replace("""", "").Trim
+                                    If Mid(attr, 12, 4) = "url=" Then
+                                        links(linkCount).Url = Mid(attr, 16).Replace("""", "").Trim
                                     End If
-                                    If Mid(attr, 6 + 7, 4) = "url=" Then
-                                        links(linkCount).Url = Mid(attr, 6 + 11).Replace("""", "").Trim
+                                    If Mid(attr, 13, 4) = "url=" Then
+                                        links(linkCount).Url = Mid(attr, 17).Replace("""", "").Trim
                                     End If
                                 ElseIf attr.StartsWith("src") Then
-                                    If Mid(attr, 3 + 2, 1) = """" Then
-                                        links(linkCount).Url = Mid(attr, 3 + 3).Replace("""", "").Trim
+                                    If Mid(attr, 5, 1) = """" Then
+                                        links(linkCount).Url = Mid(attr, 6).Replace("""", "").Trim
                                     Else
-                                        links(linkCount).Url = Mid(attr, 3 + 2).Trim
+                                        links(linkCount).Url = Mid(attr, 5).Trim
                                     End If
                                 End If
                                 If attr.StartsWith("content") Then isContent = True
@@ -260,8 +254,8 @@ Partial Public Class Assessment
                                 Exit For
                             Else
                                 ' A token such as 0;url=/next gives /next.
-                                If Mid(attr, 1 + 2, 4) = "url=" Then
-                                    links(linkCount).Url = Mid(attr, 1 + 6).Replace("""", "").Trim
+                                If Mid(attr, 3, 4) = "url=" Then
+                                    links(linkCount).Url = Mid(attr, 7).Replace("""", "").Trim
                                 Else
                                     links(linkCount).Url = attr.Replace("""", "").Trim
                                 End If
@@ -406,20 +400,19 @@ Partial Public Class Assessment
 
     Private Function IpToNumber(ByVal ipAddress As String) As Long  'converts 1.2.3.4 to a larger decimal number
         If ipAddress = "" Then Return 0
-        Dim pth As Long, numlist(3) As Long
-        Dim tmpalst() As String, i As Integer
+        Dim octets(3) As Long
+        Dim parts() As String, i As Integer
         Dim separators() As Char = New Char() {"."c}
-        tmpalst = ipAddress.Split(separators)
-        For i = 0 To 4 - 1
-            numlist(i) = Val(tmpalst(i))
+        parts = ipAddress.Split(separators)
+        For i = 0 To 3
+            octets(i) = Val(parts(i))
         Next i
-        pth = 16777216 * numlist(0) + 65536 * numlist(1) + 256 * numlist(2) + numlist(3)
-        Return pth
+        Return 16777216 * octets(0) + 65536 * octets(1) + 256 * octets(2) + octets(3)
     End Function
     Private Function UrlToBareDomain(ByVal url As String) As String
         If url = "" Then Return ""
         Dim host As String = UrlToHost(url)
-        If host.StartsWith("www.") Then host = Mid(host, 3 + 2)
+        If host.StartsWith("www.") Then host = Mid(host, 5)
         Return host
     End Function
     Private Function UrlToHost(ByVal url As String) As String 'assumes already url with http://
