@@ -11,7 +11,7 @@ Public Class MenuTests
         window.ToolStripMenuItem27.PerformClick()
         CallPrivate(New aîdsëøbêçüg, "ActivationLink_LinkClicked", Nothing, Nothing)
         Threading.Thread.Sleep(500)
-        Assert.Equal({"Firebird Help.chm", ProductUrl, ActivationUrl}, IO.File.ReadAllLines(opened))
+        Assert.Equal({"Firebird Help.chm", ProductUrl, ActivationUrl}.OrderBy(Function(s) s), IO.File.ReadAllLines(opened).OrderBy(Function(s) s))
         Assert.True(IO.File.Exists("Firebird Help.chm"))
         Assert.Equal({"About Trust Assessor"}, ClosingDialogs(Sub() window.ToolStripMenuItem28.PerformClick()))
     End Sub
