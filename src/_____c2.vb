@@ -133,7 +133,7 @@ Partial Public Class ÿöþëåc2
 
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseProxyServer", CStr(UseProxyServer))
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBUseIEProxyServer", CStr(UseSystemProxyServer))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", (ProxyServerName))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerName", ProxyServerName)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBProxyServerPort", CStr(ProxyServerPort))
 
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBinf", (RegistryCode), Microsoft.Win32.RegistryValueKind.String)
@@ -183,9 +183,9 @@ Partial Public Class ÿöþëåc2
             previousWord = word
         Next
 
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", (UrlAutoCompleteList))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", (EntityNameAutoCompleteList))
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", (EmailAutoCompleteList))
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBURLAutoCompleteList", UrlAutoCompleteList)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEntityNameAutoCompleteList", EntityNameAutoCompleteList)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\renrono\" + Application.ProductName + "\Settings", "FBEmailAutoCompleteList", EmailAutoCompleteList)
 
 
     End Sub
