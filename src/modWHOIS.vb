@@ -311,7 +311,7 @@ Partial Public Class Assessment
         Dim tagCount As Integer, attrCount As Integer, textIndex As Integer
         ' Room for 601 attributes per tag; the tag array is sized to the tags found.
         Const MaxAttributes As Integer = 600
-        Dim att_array(MaxAttributes) As String, tempatt_array(MaxAttributes) As String
+        Dim tagAttributes(MaxAttributes) As String
         If html.Trim = "" Then ReDim tags(0) : Return tags
         tagMatches = System.Text.RegularExpressions.Regex.Matches(html, "<[^>]*>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         ReDim tags(tagMatches.Count)
@@ -336,7 +336,7 @@ Partial Public Class Assessment
             token = ""
             inQuotes = False
             readyfortext = False
-            ReDim tempatt_array(MaxAttributes)
+            ReDim tagAttributes(MaxAttributes)
             attrCount = 0
             ' Outside quotes a space is dropped without ending the token. An attribute ends at its
             ' closing quote, which is kept, or at ">". For example, a=1 b="x y" yields the single
@@ -352,20 +352,20 @@ Partial Public Class Assessment
                     End If
                     If inQuotes = True Then token = token & charb
                     If readyfortext Then
-                        If token.Trim <> "" Then tempatt_array(attrCount) = token & """" : attrCount = attrCount + 1
+                        If token.Trim <> "" Then tagAttributes(attrCount) = token & """" : attrCount = attrCount + 1
                         token = ""
                         readyfortext = False
                     End If
                 Else
                     'breaks
-                    If token.Trim <> "" Then tempatt_array(attrCount) = token : attrCount = attrCount + 1
+                    If token.Trim <> "" Then tagAttributes(attrCount) = token : attrCount = attrCount + 1
                     token = ""
                 End If
             Next i
             ' With no attributes the array becomes zero-length.
             attrCount = attrCount - 1
-            ReDim Preserve tempatt_array(attrCount)
-            tags(tagCount).Attributes = tempatt_array
+            ReDim Preserve tagAttributes(attrCount)
+            tags(tagCount).Attributes = tagAttributes
             tagCount = tagCount + 1
         Next
         tagCount = tagCount - 1
@@ -496,9 +496,9 @@ Partial Public Class Assessment
         Return ""
     End Function
     Private Function LookupSecondarySuffixName(ByVal secondarySuffix As String) As String
-        Dim loop1 As Integer
-        For loop1 = 0 To UBound(secondarySuffixes)
-            If secondarySuffix.ToLower = secondarySuffixes(loop1).ToLower Then LookupSecondarySuffixName = secondarySuffixNames(loop1) : Exit Function
+        Dim index As Integer
+        For index = 0 To UBound(secondarySuffixes)
+            If secondarySuffix.ToLower = secondarySuffixes(index).ToLower Then LookupSecondarySuffixName = secondarySuffixNames(index) : Exit Function
         Next
         Return ""
     End Function
